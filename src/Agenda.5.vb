@@ -14,6 +14,7 @@ Partial Public Class Agenda
         Dim TotalLines As Single = 0.0F
         Dim PrintLeft, PrintTop, PrintRight, PrintBottom As Single
         Dim Separador As Pen
+        Dim cont As Integer
 
         ItemCount = 0
         ItemCountn = 0
