@@ -1,0 +1,164 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Drives the program in this process as a user would: starts it as My.Application joins it,
+''' answers the modal windows it opens (message boxes, input boxes, page setup, previews) and
+''' reads what it prints through the PDF printer.
+''' </summary>
+Public Module Ui
+    ''' <summary>Texts of the modal windows the program opened, message boxes by their message.</summary>
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly Replies As New Queue(Of Object)
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private Clock As Windows.Forms.Timer
+
+    Public ReadOnly Property Folder As String
+        Get
+            Return Application.StartupPath
+        End Get
+    End Property
+
+    ''' <summary>Clears the startup folder's data and writes the unit's BeltaToCfg.txt (none for Nothing).</summary>
+    Public Sub NewFolder(Optional config As String = "Centro|123|A|456")
+        For Each f In Directory.GetFiles(Folder, "*.xml").Concat(Directory.GetFiles(Folder, "*.txt"))
+            File.Delete(f)
+        Next
+        If config IsNot Nothing Then File.WriteAllText(Path.Combine(Folder, "BeltaToCfg.txt"), config.Replace("|", vbCrLf) & vbCrLf)
+        Shown.Clear()
+        Replies.Clear()
+    End Sub
+
+    ''' <summary>Writes a data file into the startup folder the way the program does, as a DataTable's XML.</summary>
+    Public Sub WriteTable(file As String, table As String, columns As String, ParamArray rows As String())
+        Dim t As New DataTable(table)
+        For Each c In columns.Split("|"c)
+            t.Columns.Add(c)
+        Next
+        For Each r In rows
+            t.Rows.Add(r.Split("|"c))
+        Next
+        t.WriteXml(Path.Combine(Folder, file))
+    End Sub
+
+    Public Function ReadTable(file As String) As DataTable
+        Dim ds As New DataSet()
+        ds.ReadXml(Path.Combine(Folder, file))
+        Return If(ds.Tables.Count > 0, ds.Tables(0), New DataTable())
+    End Function
+
+    ''' <summary>Starts the program's main form as My.Application names it, and shows it.</summary>
+    Public Function Start() As BeltaTo.Form1
+        Dim app As New BeltaTo.My.MyApplication()
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
+        Dim main = CType(app.GetType().GetProperty("MainForm", flags).GetValue(app), BeltaTo.Form1)
+        Pump()
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>Closes every window and drops the program's default form instances.</summary>
+    Public Sub Finish()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        Dim forms = BeltaTo.My.MyProject.Forms
+        For Each p In forms.GetType().GetProperties().Where(Function(x) x.CanWrite)
+            p.SetValue(forms, Nothing)
+        Next
+        Answered.Clear()
+        If Clock IsNot Nothing Then Clock.Dispose() : Clock = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Queues the answers to the next modal windows, in order: a button's text ("Yes", "No", "OK",
+    ''' "Cancel"), "Close", any other text to type and confirm, or an action that works the window.
+    ''' </summary>
+    Public Sub Answer(ParamArray replies As Object())
+        For Each r In replies
+            Ui.Replies.Enqueue(r)
+        Next
+        Pump()
+    End Sub
+
+    Public ReadOnly Property Pending As Integer
+        Get
+            Return Replies.Count
+        End Get
+    End Property
+
+    Private Sub Pump()
+        If Clock IsNot Nothing Then Clock.Dispose()
+        Clock = New Windows.Forms.Timer With {.Interval = 150}
+        AddHandler Clock.Tick, AddressOf Tick
+        Clock.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        Dim modal = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f))
+        If modal Is Nothing Then Return
+        Answered.Add(modal)
+        Dim text = TryCast(modal.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(modal), String)
+        Shown.Add(If(text, modal.Text))
+        ' A new clock serves the windows that this answer opens in turn.
+        Pump()
+        Dim reply As Object = If(Replies.Count > 0, Replies.Dequeue(), "Close")
+        Dim work = TryCast(reply, Action(Of Form))
+        If work IsNot Nothing Then
+            work(modal)
+            modal.Close()
+            Return
+        End If
+        Dim button = modal.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = CStr(reply))
+        If button IsNot Nothing Then
+            button.PerformClick()
+        ElseIf CStr(reply) = "Close" Then
+            modal.Close()
+        Else
+            AllControls(modal).OfType(Of TextBox)().First().Text = CStr(reply)
+            modal.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+        End If
+    End Sub
+
+    Public Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Raises a control's DoubleClick as the user's double-click does.</summary>
+    Public Sub DoubleClick(control As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Selects a grid row and double-clicks the grid.</summary>
+    Public Sub DoubleClickRow(grid As DataGridView, row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        DoubleClick(grid)
+    End Sub
+
+    Public Function Column(grid As DataGridView, index As Integer) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(index).Value)).ToList()
+    End Function
+
+    ''' <summary>Runs a step that prints, and returns the text of the PDF the printer wrote for it.</summary>
+    Public Function Printed(printing As Action) As String
+        Dim outbox = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Directory.CreateDirectory(outbox)
+        Dim before = Directory.GetFiles(outbox, "*.pdf")
+        printing()
+        For wait = 1 To 120
+            Dim made = Directory.GetFiles(outbox, "*.pdf").Except(before).FirstOrDefault()
+            If made IsNot Nothing Then
+                Thread.Sleep(500)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & made & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                Return text
+            End If
+            Thread.Sleep(500)
+        Next
+        Throw New TimeoutException("nothing was printed")
+    End Function
+End Module
