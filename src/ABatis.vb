@@ -399,9 +399,9 @@ Public Class ABatis
             ' that CDate cannot parse raises an exception outside the Try.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpData.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
-                    ' After RemoveAt the next row shifts into this index. Stepping back one makes
-                    ' the increment below examine that row instead of skipping it. If RemoveAt
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
+                    ' After the delete the next row shifts into this index. Stepping back one makes
+                    ' the increment below examine that row instead of skipping it. If the delete
                     ' fails, the index is not stepped back and the row stays.
                     wdados = wdados - 1
                 Catch ex As Exception
@@ -419,7 +419,7 @@ Public Class ABatis
             ' which carries the time of day, so a row at midnight on the eighth day still passes.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > dtpData.Value.AddDays(8) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -435,7 +435,7 @@ Public Class ABatis
     ''' Rows removed by the earlier window are gone from the table. So a new date rebuilds the table
     ''' from the files before filtering again.
     ''' </summary>
-    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.TextChanged
+    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         'Atribui Colunas
@@ -489,7 +489,7 @@ Public Class ABatis
         While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpData.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -503,7 +503,7 @@ Public Class ABatis
 
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > dtpData.Value.AddDays(8) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 

@@ -25,8 +25,8 @@ Partial Public Class Agenda
         End If
         ' The window runs from one day before the meeting date to 22 days after it. For a meeting
         ' on 5 March, entries from 4 March to 27 March stay in the announcements grid.
-        dtpInicio.Text = dtpData.Value.AddDays(-1)
-        dtpFim.Text = dtpData.Value.AddDays(22)
+        dtpInicio.Value = dtpData.Value.AddDays(-1)
+        dtpFim.Value = dtpData.Value.AddDays(22)
 
 
         '*********************************************************************************************************
@@ -175,7 +175,7 @@ Partial Public Class Agenda
         'elimina registros anteriores à data de início
         wnLinhasDados = dgvAnuncios.RowCount - 1
         ' Each pass recomputes RowCount, and the index is stepped back after a removal. This is
-        ' needed because RemoveAt shifts the next row into the same slot; without the step back,
+        ' needed because the delete shifts the next row into the same slot; without the step back,
         ' that row would be skipped.
         Do While wdados <= wnLinhasDados
             ' Column 0 is "data". The columns were added without a type, so values are strings.
@@ -185,7 +185,7 @@ Partial Public Class Agenda
                 Try
                     ' The grid is bound to DTAnuncios, so this removes the row from the table in
                     ' memory. This method never writes the table back to the XML file.
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
                 End Try
@@ -201,7 +201,7 @@ Partial Public Class Agenda
             ' This second pass is the same as the first, but it drops entries after the end date.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
                 End Try
@@ -220,7 +220,7 @@ Partial Public Class Agenda
             ' keeps every entry.
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) <> CDate(dtpData.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
                 End Try
@@ -236,7 +236,7 @@ Partial Public Class Agenda
             ' dgvApoioG keeps the whole file.
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) <> CDate(dtpData.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
                 End Try

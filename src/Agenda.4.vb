@@ -9,11 +9,11 @@ Partial Public Class Agenda
     ''' This runs on every change to the date text. All five tables are rebuilt from disk each time,
     ''' so rows removed by an earlier date are loaded again.
     ''' </summary>
-    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.TextChanged
+    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
         ' The window runs from the day before the chosen date to 22 days after it. For example, 10
         ' March gives 9 March to 1 April. Both ends are inclusive in the filters below.
-        dtpInicio.Text = dtpData.Value.AddDays(-1)
-        dtpFim.Text = dtpData.Value.AddDays(23 - 1)
+        dtpInicio.Value = dtpData.Value.AddDays(-1)
+        dtpFim.Value = dtpData.Value.AddDays(23 - 1)
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -138,7 +138,7 @@ Partial Public Class Agenda
         Call CarregaGrid6()
         Call CarregaGrid7()
 
-        ' After a RemoveAt, the index steps back one so the next increment lands on the row that
+        ' After a delete, the index steps back one so the next increment lands on the row that
         ' moved into the freed slot. Without the step back, every row after a removed one would go
         ' unchecked.
         wdados = 0
@@ -147,7 +147,7 @@ Partial Public Class Agenda
             ' the Try.
             If CDate(dgvAnuncios.Rows.Item(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -159,7 +159,7 @@ Partial Public Class Agenda
         While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows.Item(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -172,7 +172,7 @@ Partial Public Class Agenda
             ' Ordinance rows keep their date in the fourth column (index 3), not the first.
             If CDate(dgvOrdena.Rows.Item(wdados).Cells(3).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -184,7 +184,7 @@ Partial Public Class Agenda
         While wdados <= dgvOrdena.RowCount - 1
             If CDate(dgvOrdena.Rows.Item(wdados).Cells(3).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -196,7 +196,7 @@ Partial Public Class Agenda
         While wdados <= dgvApoio.RowCount - 1
             If CDate(dgvApoio.Rows.Item(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -208,7 +208,7 @@ Partial Public Class Agenda
         While wdados <= dgvApoio.RowCount - 1
             If CDate(dgvApoio.Rows.Item(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try

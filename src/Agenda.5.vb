@@ -311,7 +311,7 @@ Partial Public Class Agenda
         txtMembApoio.Focus()
         ' The file name is prefixed with the unit number, so each unit keeps its own apoio.xml in
         ' the startup folder.
-        DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "apoio.xml")
+        DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
 
         CarregaGrid3()
         ' After reloading, this drops every grid row whose date differs from the meeting date in
@@ -323,7 +323,7 @@ Partial Public Class Agenda
             If Date.Compare(CDate(dgvApoio.Rows(wdados).Cells(0).Value), CDate(dtpData.Text)) <> 0 Then
 
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     ' After a removal the next row shifts into the same index. Stepping back one
                     ' makes the increment below land on it again, so no row is skipped.
                     wdados = wdados - 1
@@ -364,7 +364,7 @@ Partial Public Class Agenda
         End If
         txtMembro.Clear()
         txtMembro.Focus()
-        DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "ordena.xml")
+        DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
         CarregaGrid2()
         CarregaGrid6()
     End Sub
@@ -379,11 +379,11 @@ Partial Public Class Agenda
             ' nothing to delete.
             a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvOrdenaG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
             If a = 6.0 Then
-                dgvOrdenaG.Rows.Remove(dgvOrdenaG.CurrentRow)
+                CType(dgvOrdenaG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The file is rewritten only when the user confirms, so a declined prompt leaves
                 ' ordena.xml untouched.
-                DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "ordena.xml")
+                DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             End If
         Catch ex As Exception
             MessageBox.Show("Não existem itens para Exclusão")
@@ -400,10 +400,10 @@ Partial Public Class Agenda
         Try
             a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvApoioG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
             If a = 6.0 Then
-                dgvApoioG.Rows.Remove(dgvApoioG.CurrentRow)
+                CType(dgvApoioG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Same confirm-then-save rule as for ordinances, applied to apoio.xml.
-                DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "apoio.xml")
+                DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             End If
         Catch ex As Exception
             MessageBox.Show("Não existem itens para Exclusão")
@@ -420,7 +420,7 @@ Partial Public Class Agenda
         Try
             a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvAnuncios.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
             If a = 6.0 Then
-                dgvAnuncios.Rows.Remove(dgvAnuncios.CurrentRow)
+                CType(dgvAnuncios.CurrentRow.DataBoundItem, DataRowView).Delete()
                 ' The current meeting date is used as the caption of the confirmation box.
                 MessageBox.Show("Registro excluído com sucesso", Me.dtpData.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -6,7 +6,7 @@ Partial Public Class Agenda
     ''' Runs on every change to the end date. It rebuilds all five tables from disk and then trims
     ''' them to the chosen range, so earlier removals do not carry over.
     ''' </summary>
-    Private Sub dtpFim_TextChanged(sender As Object, e As EventArgs) Handles dtpFim.TextChanged
+    Private Sub dtpFim_TextChanged(sender As Object, e As EventArgs) Handles dtpFim.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -144,7 +144,7 @@ Partial Public Class Agenda
         'Trata Anuncios
         wdados = 0
         ' Removing a row shifts the next one into the same index, so the index is stepped back to
-        ' re-check that position. If RemoveAt throws, the Catch skips the step-back and the loop
+        ' re-check that position. If the delete throws, the Catch skips the step-back and the loop
         ' moves past that row.
         While wdados <= dgvAnuncios.RowCount - 1
             ' The bounds are inclusive. With a range of 01/03 to 31/03, a row dated 31/03 stays
@@ -152,7 +152,7 @@ Partial Public Class Agenda
             ' current culture's date format.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -165,7 +165,7 @@ Partial Public Class Agenda
         While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -182,7 +182,7 @@ Partial Public Class Agenda
             ' it in the first.
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -195,7 +195,7 @@ Partial Public Class Agenda
         While wdados <= dgvOrdena.RowCount - 1
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -210,7 +210,7 @@ Partial Public Class Agenda
         While wdados <= dgvApoio.RowCount - 1
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -223,7 +223,7 @@ Partial Public Class Agenda
         While wdados <= dgvApoio.RowCount - 1
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 

@@ -10,7 +10,7 @@ Partial Public Class Agenda
     ''' Runs on every text change of the start picker and rebuilds every table from disk. Each date
     ''' change therefore filters the full files, not the rows left over from the previous range.
     ''' </summary>
-    Private Sub dtpInicio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicio.TextChanged
+    Private Sub dtpInicio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicio.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -142,14 +142,14 @@ Partial Public Class Agenda
         '====================================================================================
 
         wdados = 0
-        ' After RemoveAt the next row shifts into the same index, so the cursor steps back one to
+        ' After the delete the next row shifts into the same index, so the cursor steps back one to
         ' recheck it. Example: dates 1, 2, 3 with start 3 remove index 0 twice and keep the third
         ' row. The comparison is strict, so a row dated exactly on dtpInicio stays. CDate sits
         ' outside the Try, so a cell that is not a date raises an error here.
         Do While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -163,7 +163,7 @@ Partial Public Class Agenda
             ' Same pass against dtpFim; a row dated exactly on the end date is kept.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -178,7 +178,7 @@ Partial Public Class Agenda
             ' Assumes the grid columns follow the Columns.Add order above, where Data is fourth.
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -190,7 +190,7 @@ Partial Public Class Agenda
         Do While wdados <= dgvOrdena.RowCount - 1
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -205,7 +205,7 @@ Partial Public Class Agenda
             ' Apoio's Data is its first column, hence Cells(0).
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -217,7 +217,7 @@ Partial Public Class Agenda
         Do While wdados <= dgvApoio.RowCount - 1
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 

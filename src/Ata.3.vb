@@ -63,7 +63,7 @@ Partial Public Class Ata
 
         Me.dtpInicio.Text = Me.dtpData.Text
         ' Announcements are kept from dtpInicio to this date, 15 days after the chosen one.
-        Me.dtpFim.Text = Me.dtpData.Value.AddDays(15)
+        Me.dtpFim.Value = Me.dtpData.Value.AddDays(15)
 
 
         DTAnuncios = New DataTable("Registro")
@@ -347,16 +347,16 @@ Partial Public Class Ata
 
         wfim = dgvAnuncios.RowCount - 1
 
-        ' Deletes announcements dated before the start date. After RemoveAt the next row slides
+        ' Deletes announcements dated before the start date. After the delete the next row slides
         ' into the same index, so wdados steps back one to check it. wfim is recomputed because
-        ' the count shrinks. If RemoveAt throws, the row stays and the index still moves past it.
+        ' the count shrinks. If the delete throws, the row stays and the index still moves past it.
         While wdados <= wfim
 
             ' CDate parses with the current culture and sits outside the Try, so a stored date
             ' this culture cannot read raises out of Load.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -379,7 +379,7 @@ Partial Public Class Ata
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
 
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -402,7 +402,7 @@ Partial Public Class Ata
             If CDate(dgvOrdena.Rows(wdados).Cells(3).Value) <> CDate(dtpData.Text) Then
 
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -424,7 +424,7 @@ Partial Public Class Ata
             If CDate(dgvApoio.Rows(wdados).Cells(0).Value) <> CDate(dtpData.Text) Then
 
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -460,7 +460,7 @@ Partial Public Class Ata
             If CDate(dgv.Rows(wdados).Cells(0).Value) <> CDate(dtpData.Text) Then
 
                 Try
-                    dgv.Rows.RemoveAt(wdados)
+                    CType(dgv.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try

@@ -49,7 +49,7 @@ Partial Public Class Ata
             End If
             ' The file name is Form1.lblNumero.Text followed by atas.xml, so each unit gets its
             ' own file; Windows treats atas and Atas as the same name.
-            DTAtasG.WriteXml(Application.StartupPath() + "\" + Form1.lblNumero.Text + "atas.xml")
+            DTAtasG.WriteXml(Application.StartupPath() + "\" + Form1.lblNumero.Text + "Atas.xml")
             CarregaGrid5()
 
             MsgBox("Ata Gravada..")
@@ -118,7 +118,7 @@ Partial Public Class Ata
 
             If CDate(dgv.Rows(wdados).Cells(0).Value) <> CDate(dtpData.Text) Then
                 Try
-                    dgv.Rows.RemoveAt(wdados)
+                    CType(dgv.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     ' After a removal the next row moves into the same index, so the index is
                     ' stepped back before the increment.
                     wdados = wdados - 1
@@ -177,7 +177,7 @@ Partial Public Class Ata
 
             If resposta = 6 Then
 
-                dgvAnuncios.Rows.Remove(dgvAnuncios.CurrentRow)
+                CType(dgvAnuncios.CurrentRow.DataBoundItem, DataRowView).Delete()
 
                 MessageBox.Show("Registro excluído com sucesso", dtpData.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Partial Public Class Ata
     Inherits System.Windows.Forms.Form
 
-    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.TextChanged
+    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
         ' DayOfWeek is 0 only for Sunday, so any other day skips the loop and leaves dia at 0,
         ' which falls to the "Dia da Semana" branch below.
         Dim MyDate As Integer = CInt(dtpData.Value.DayOfWeek)
@@ -61,7 +61,7 @@ Partial Public Class Ata
         ' Announcements are kept for a window from the picked date to 15 days after it, e.g. the
         ' 2nd through the 17th.
         dtpInicio.Text = dtpData.Text
-        dtpFim.Text = dtpData.Value.AddDays(15)
+        dtpFim.Value = dtpData.Value.AddDays(15)
         'Inicializando o Registro
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -263,14 +263,14 @@ Partial Public Class Ata
         CarregaGrid7()
         'Deleta as linhas velhas ou novas == onde existe os parametros
         wdados = 0
-        ' After RemoveAt the next row moves into the same index, so the index is stepped back to
+        ' After the delete the next row moves into the same index, so the index is stepped back to
         ' avoid skipping it.
         While wdados <= dgvAnuncios.RowCount - 1
             ' Rows dated before dtpInicio are dropped here, and rows after dtpFim in the next
             ' loop.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -282,7 +282,7 @@ Partial Public Class Ata
         While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -297,7 +297,7 @@ Partial Public Class Ata
             ' day's ordinances.
             If (CDate(dgvOrdena.Rows(wdados).Cells(3).Value) = CDate(dtpData.Text)) = False Then
                 Try
-                    dgvOrdena.Rows.RemoveAt(wdados)
+                    CType(dgvOrdena.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -310,7 +310,7 @@ Partial Public Class Ata
         While wdados <= dgvApoio.RowCount - 1
             If (CDate(dgvApoio.Rows(wdados).Cells(0).Value) = CDate(dtpData.Text)) = False Then
                 Try
-                    dgvApoio.Rows.RemoveAt(wdados)
+                    CType(dgvApoio.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -331,7 +331,7 @@ Partial Public Class Ata
         While wdados <= dgv.RowCount - 1
             If (CDate(dgv.Rows(wdados).Cells(0).Value) = CDate(dtpData.Text)) = False Then
                 Try
-                    dgv.Rows.RemoveAt(wdados)
+                    CType(dgv.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 

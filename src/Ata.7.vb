@@ -38,7 +38,7 @@ Partial Public Class Ata
 
         ' The file name is prefixed with Form1.lblNumero.Text, so each number keeps its own set of
         ' XML files in the startup folder.
-        DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "apoio.xml")
+        DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
         CarregaGrid3()
     End Sub
 
@@ -69,7 +69,7 @@ Partial Public Class Ata
         txtOrdPor.Clear()
         txtMembro.Focus()
 
-        DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "ordena.xml")
+        DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
 
         CarregaGrid2()
         CarregaGrid6()
@@ -82,15 +82,14 @@ Partial Public Class Ata
             Dim Result As Integer = MessageBox.Show("Deseja excluir o registro? " & dgvG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
             If Result = vbYes Then
 
-                dgvG.Rows.Remove(dgvG.CurrentRow)
+                CType(dgvG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 txtPresidida.Focus()
                 MessageBox.Show("Registro excluído com sucesso", dtpData.Text, _
                 MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-                ' Windows file names ignore case, so "atas.xml" here and "Atas.xml" below name the
-                ' same file. Only DTAtasG is saved, so the deletion reaches the file only through
+                ' Only DTAtasG is saved, so the deletion reaches the file only through
                 ' the grid's binding to that table.
-                DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "atas.xml")
+                DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
 
                 txtPresidida.Focus()
 
@@ -151,10 +150,10 @@ Partial Public Class Ata
         Do While wdados <= dgv.RowCount - 1
             If CDate(dgv.Rows(wdados).Cells(0).Value) <> CDate(dtpData.Text) Then
                 Try
-                    ' If RemoveAt throws, the step back is skipped and the row stays, so the loop
+                    ' If the delete throws, the step back is skipped and the row stays, so the loop
                     ' moves on instead of retrying forever. The removal affects only the in-memory
                     ' DTAtas, because nothing is written to Atas.xml here.
-                    dgv.Rows.RemoveAt(wdados)
+                    CType(dgv.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
 
@@ -176,10 +175,10 @@ Partial Public Class Ata
             ' message. apoio.xml is saved only after a confirmed removal.
             result = MessageBox.Show("Deseja excluir o registro? " & dgvApoioG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
             If result = vbYes Then
-                dgvApoioG.Rows.Remove(dgvApoioG.CurrentRow)
+                CType(dgvApoioG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", _
                 MessageBoxButtons.OK, MessageBoxIcon.Information)
-                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "apoio.xml")
+                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
 
             End If
         Catch ex As Exception
@@ -196,10 +195,10 @@ Partial Public Class Ata
             ' removal.
             result = MessageBox.Show("Deseja excluir o registro? " & dgvOrdenaG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
             If result = vbYes Then
-                dgvOrdenaG.Rows.Remove(dgvOrdenaG.CurrentRow)
+                CType(dgvOrdenaG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", _
                 MessageBoxButtons.OK, MessageBoxIcon.Information)
-                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "ordena.xml")
+                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End If
         Catch ex As Exception
             MessageBox.Show("Não existem itens para Exclusão")

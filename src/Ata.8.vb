@@ -546,7 +546,7 @@ Partial Public Class Ata
     ''' Rebuilds the announcement list each time the start date's text changes, reading dtpFim at
     ''' that moment; a change to the end date alone is not acted on here.
     ''' </summary>
-    Private Sub dtpInicio_TextChanged(sender As Object, e As EventArgs) Handles dtpInicio.TextChanged
+    Private Sub dtpInicio_TextChanged(sender As Object, e As EventArgs) Handles dtpInicio.ValueChanged
         Dim wreg As Object
         ' Columns added by name only are string columns, so dates stay as text until CDate parses
         ' them below.
@@ -621,7 +621,7 @@ Partial Public Class Ata
                 ' If the removal throws, the error is swallowed and the index is not stepped back,
                 ' so that row stays in the grid and the loop moves on.
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch DeleteException
                 End Try
@@ -642,7 +642,7 @@ Partial Public Class Ata
             ' loop the range includes both ends.
             If Date.Compare(CDate(dgvAnuncios.Rows.Item(wdados).Cells(0).Value), CDate(dtpFim.Text)) > 0 Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch intervaloexception
                 End Try

@@ -5,7 +5,7 @@ Partial Public Class Ata
     ''' Runs on every change of the end date. The table is rebuilt from scratch, so rows removed by
     ''' an earlier filter come back before the new date range is applied.
     ''' </summary>
-    Private Sub dtpFim_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFim.TextChanged
+    Private Sub dtpFim_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFim.ValueChanged
 
         ' The print handler reads grid cells by position, so this column order must match the
         ' Cells(0) to Cells(4) reads there.
@@ -63,7 +63,7 @@ Partial Public Class Ata
             ' here, outside the Try.
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) < CDate(dtpInicio.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
                 End Try
@@ -76,7 +76,7 @@ Partial Public Class Ata
         While wdados <= dgvAnuncios.RowCount - 1
             If CDate(dgvAnuncios.Rows(wdados).Cells(0).Value) > CDate(dtpFim.Text) Then
                 Try
-                    dgvAnuncios.Rows.RemoveAt(wdados)
+                    CType(dgvAnuncios.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados -= 1
                 Catch ex As Exception
 

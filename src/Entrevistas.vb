@@ -1,6 +1,5 @@
 ''' <summary>
-''' Keeps a unit's interviews in StartupPath\&lt;lblNumero&gt;Entrevistas.xml. The save paths spell
-''' it "entrevistas", which is the same file on Windows because file names ignore case.
+''' Keeps a unit's interviews in StartupPath\&lt;lblNumero&gt;Entrevistas.xml.
 ''' </summary>
 Public Class Entrevistas
     'Controla o Clique no botão "Sair"...
@@ -145,7 +144,7 @@ Public Class Entrevistas
             MsgBox("Preencha todos os campos!")
         End If
         'Grava Dados na xml
-        tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "entrevistas" & ".xml")
+        tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml")
         mskHor.Focus()
     End Sub
 
@@ -167,12 +166,12 @@ Public Class Entrevistas
                     varMsg = CInt(strMsg)
                     If varMsg = 6 Then
                         'Exclui o Registro do Grid!!!
-                        dgvRegistro.Rows.Remove(dgvRegistro.CurrentRow)
+                        CType(dgvRegistro.CurrentRow.DataBoundItem, DataRowView).Delete()
 
                         'Coloca msg na tela!!
                         MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         'Grava Dados na xml
-                        tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "entrevistas" & ".xml")
+                        tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml")
                     End If
                 Catch ex As Exception
                     MessageBox.Show("Não existem itens para Exclusão")

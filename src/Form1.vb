@@ -225,7 +225,7 @@ Public Class Form1
         For cont As Integer = 0 To dgvAgenda.RowCount - 1
             If Not DateTime.Compare(dgvAgenda.Rows(wdados).Cells(0).Value, Me.dtpData.Text) = 0 Then
                 Try
-                    dgvAgenda.Rows.RemoveAt(wdados)
+                    CType(dgvAgenda.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -425,7 +425,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.TextChanged
+    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
         datatable = New DataTable("Entrevistas")
         datatable.Columns.Add("data")
         datatable.Columns.Add("hor")
@@ -451,7 +451,7 @@ Public Class Form1
         For cont As Integer = 0 To dgvAgenda.RowCount - 1
             If Not DateTime.Compare(dgvAgenda.Rows(wdados).Cells(0).Value, Me.dtpData.Text) = 0 Then
                 Try
-                    dgvAgenda.Rows.RemoveAt(wdados)
+                    CType(dgvAgenda.Rows(wdados).DataBoundItem, DataRowView).Delete()
                     wdados = wdados - 1
                 Catch ex As Exception
                 End Try
@@ -459,7 +459,7 @@ Public Class Form1
             wdados = wdados + 1
         Next
         dgvAgenda.Sort(dgvAgenda.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
-
+        Me.GroupBox1.Visible = Me.dgvAgenda.RowCount > 0
 
     End Sub
 

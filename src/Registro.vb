@@ -177,9 +177,8 @@ Public Class Registro
                 MsgBox("Preencha todos os campos!")
             End If
 
-            ' This runs even when no row was added. Windows ignores path case, so this is the file
-            ' read at load.
-            DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "registro.xml")
+            ' This runs even when no row was added.
+            DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml")
         Else
             If txtEvento.Text.Length > 3 Then
                 Dim NewRegistro As DataRow
@@ -197,7 +196,7 @@ Public Class Registro
             End If
 
 
-            DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "registro.xml")
+            DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml")
 
         End If
 
@@ -212,13 +211,12 @@ Public Class Registro
             ' Nothing, which lands in the Catch.
             Dim resultado As Integer = CType(MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegistro.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo), String)
             If (resultado = vbYes) Then
-                ' The grid is bound to the table, so removing the grid row also removes its
-                ' DataRow, and WriteXml then omits it.
-                dgvRegistro.Rows.Remove(dgvRegistro.CurrentRow)
+                ' Deleting the row's bound item removes its DataRow, and WriteXml then omits it.
+                CType(dgvRegistro.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' This path uses lblEstaca, while Load uses wNumEstaca. The deletion reaches the
                 ' loaded file only when both hold the same text.
-                DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "registro.xml")
+                DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End If
 
         Catch ex As Exception
@@ -232,10 +230,10 @@ Public Class Registro
 
             Dim resultado As Integer = CType(MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegAla.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo), String)
             If (resultado = vbYes) Then
-                dgvRegAla.Rows.Remove(dgvRegAla.CurrentRow)
+                CType(dgvRegAla.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' This path uses lblNumero, while Load uses wNumUnidade.
-                DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "registro.xml")
+                DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
             End If
 
         Catch ex As Exception

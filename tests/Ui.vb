@@ -41,6 +41,21 @@ Public Module Ui
         t.WriteXml(Path.Combine(Folder, file))
     End Sub
 
+    Public Const Registro = "data|hor|alaestaca|organizacao|evento"
+    Public Const Entrevistas = "data|hor|tipo|quem|membro|St"
+    Public Const Ordena = "Nome|Ordenanca|por|Data"
+    Public Const Apoio = "Data|Tipo|Nome|Chamado"
+
+    ''' <summary>Writes the unit's and the stake's data files with no rows, as Zerar Registros writes them.</summary>
+    Public Sub EmptyFiles(Optional unit As String = "123", Optional stake As String = "456")
+        WriteTable(stake & "Registro.xml", "Registro", Registro)
+        WriteTable(unit & "Registro.xml", "Registro", Registro)
+        WriteTable(unit & "Entrevistas.xml", "Entrevistas", Entrevistas)
+        WriteTable(unit & "Ordena.xml", "Ordena", Ordena)
+        WriteTable(unit & "Apoio.xml", "Apoio", Apoio)
+        WriteTable(unit & "Atas.xml", "Atas", "Data|Frequencia|Presidida|Dirigida|Regente|Pianista|HinoAbertura|POracao|HSacramental|POrador|TemaPOrador|SOrador|TemaSOrador|HinoEspecial|UOrador|UHino|OFinal|HinoQuorum|OraQuorum|Preludio|Posludio|Tempo1|Tempo2|Tempo3|Recepcionista|TemaUOrador")
+    End Sub
+
     Public Function ReadTable(file As String) As DataTable
         Dim ds As New DataSet()
         ds.ReadXml(Path.Combine(Folder, file))
@@ -69,7 +84,17 @@ Public Module Ui
             p.SetValue(forms, Nothing)
         Next
         Answered.Clear()
+        ' The program's Application.Exit leaves a quit message that would end the next modal
+        ' window at once: a short modal window takes it.
+        Using drain As New Form With {.ShowInTaskbar = False}, timer As New Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub() drain.Close()
+            timer.Start()
+            drain.ShowDialog()
+        End Using
         If Clock IsNot Nothing Then Clock.Dispose() : Clock = Nothing
+        ' The program leaves the streams of the files it creates open until it ends.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>
@@ -82,6 +107,15 @@ Public Module Ui
         Next
         Pump()
     End Sub
+
+    ''' <summary>An answer that works the window of type T, which is closed after it.</summary>
+    Public Function Work(Of T As Form)(steps As Action(Of T)) As Action(Of Form)
+        Return Sub(f) steps(CType(f, T))
+    End Function
+
+    Public Function Day(Optional offset As Integer = 0) As String
+        Return Format(Date.Today.AddDays(offset), "dd/MM/yyyy")
+    End Function
 
     Public ReadOnly Property Pending As Integer
         Get
@@ -97,6 +131,8 @@ Public Module Ui
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs)
+        ' A common dialog shows the same window each time it opens.
+        Answered.RemoveWhere(Function(f) Not f.Visible)
         Dim modal = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f))
         If modal Is Nothing Then Return
         Answered.Add(modal)
@@ -105,21 +141,27 @@ Public Module Ui
         ' A new clock serves the windows that this answer opens in turn.
         Pump()
         Dim reply As Object = If(Replies.Count > 0, Replies.Dequeue(), "Close")
-        Dim work = TryCast(reply, Action(Of Form))
-        If work IsNot Nothing Then
-            work(modal)
+        Try
+            Dim work = TryCast(reply, Action(Of Form))
+            If work IsNot Nothing Then
+                work(modal)
+                modal.Close()
+                Return
+            End If
+            Dim buttons = AllControls(modal).OfType(Of Button)()
+            Dim button = buttons.FirstOrDefault(Function(b) b.Text = CStr(reply))
+            If button IsNot Nothing Then
+                button.PerformClick()
+            ElseIf CStr(reply) = "Close" Then
+                modal.Close()
+            Else
+                AllControls(modal).OfType(Of TextBox)().First().Text = CStr(reply)
+                buttons.First(Function(b) b.Text = "OK").PerformClick()
+            End If
+        Catch ex As Exception
+            Shown.Add("failed: " & ex.ToString())
             modal.Close()
-            Return
-        End If
-        Dim button = modal.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = CStr(reply))
-        If button IsNot Nothing Then
-            button.PerformClick()
-        ElseIf CStr(reply) = "Close" Then
-            modal.Close()
-        Else
-            AllControls(modal).OfType(Of TextBox)().First().Text = CStr(reply)
-            modal.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-        End If
+        End Try
     End Sub
 
     Public Function AllControls(parent As Control) As IEnumerable(Of Control)
