@@ -131,11 +131,17 @@ Public Module Ui
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        ' A common dialog shows the same window each time it opens.
-        Answered.RemoveWhere(Function(f) Not f.Visible)
         Dim modal = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f))
         If modal Is Nothing Then Return
         Answered.Add(modal)
+        ' The same window may open again (a dialog or form shown once more): it is answered anew.
+        Dim release As EventHandler = Nothing
+        release = Sub()
+                      If modal.Visible Then Return
+                      Answered.Remove(modal)
+                      RemoveHandler modal.VisibleChanged, release
+                  End Sub
+        AddHandler modal.VisibleChanged, release
         Dim text = TryCast(modal.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(modal), String)
         Shown.Add(If(text, modal.Text))
         ' A new clock serves the windows that this answer opens in turn.
