@@ -384,7 +384,7 @@ Public Class FormDesp
                 Case 2000000 To 999999999
                     resto = Decimal.Remainder(number, 1000000)
                     If (resto = 0) Then
-                        Return (getInteger(Convert.ToInt64(number) \ 1000000L) & " Milhões")
+                        Return (getInteger(Convert.ToInt64(number) \ 1000000L) & "Milhões ")
                     End If
                     If (resto <= 100) Then
                         Return (getInteger(Convert.ToInt64(number) \ 1000000L) & "Milhões e " & getInteger(Decimal.Remainder(number, 1000000)))
@@ -403,7 +403,7 @@ Public Class FormDesp
                 Case Else
                     resto = Decimal.Remainder(number, 1000000000)
                     If (resto = 0) Then
-                        Return (getInteger(Convert.ToInt64(number) \ 1000000000L) & " Bilhões")
+                        Return (getInteger(Convert.ToInt64(number) \ 1000000000L) & "Bilhões ")
                     End If
                     If (resto <= 100) Then
                         Return (getInteger(Convert.ToInt64(number) \ 1000000000L) & "Bilhões e " & getInteger(Decimal.Remainder(number, 1000000000)))

@@ -190,6 +190,15 @@ Public Module Ui
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(index).Value)).ToList()
     End Function
 
+    ''' <summary>
+    ''' Prints what a preview shows to the printer (Mono's preview has no working printer button),
+    ''' so that its text can be read.
+    ''' </summary>
+    Public Sub PrintFromPreview(preview As PrintPreviewDialog)
+        preview.Document.PrintController = New Printing.StandardPrintController()
+        preview.Document.Print()
+    End Sub
+
     ''' <summary>Runs a step that prints, and returns the text of the PDF the printer wrote for it.</summary>
     Public Function Printed(printing As Action) As String
         Dim outbox = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
