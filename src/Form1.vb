@@ -239,7 +239,7 @@ Public Class Form1
             If My.Computer.Network.IsAvailable Then
                 Try
                     Wconexao = 1
-                    My.Computer.Network.Ping("www.google.pt", 5)
+                    My.Computer.Network.Ping(My.Settings.TesteConexao, 5)
                 Catch
                     Wconexao = 0
                 End Try
@@ -247,11 +247,11 @@ Public Class Form1
                 MsgBox("Computador sem Conexão de Cabo de Rede.")
             End If
 
-            Dim urlAnuncios As String = "ftp://ftp.telritro.com.br/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
+            Dim urlAnuncios As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
             If Wconexao = 1 Then
                 DownloadViaFTP(urlAnuncios, "telritro.com.br", "<FTP_PASSWORD>")
             End If
-            urlAnuncios = "ftp://ftp.telritro.com.br/Estaca\Templo.txt"
+            urlAnuncios = "ftp://" & My.Settings.ServidorFtp & "/Estaca\Templo.txt"
             If Wconexao = 1 Then
                 DownloadViaFTP(urlAnuncios, "telritro.com.br", "<FTP_PASSWORD>")
             End If
@@ -473,7 +473,7 @@ Public Class Form1
     End Sub
 
     Private Sub PicDow_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicDow.DoubleClick
-        Dim urlArquivo As String = "ftp://ftp.telritro.com.br/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
+        Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
         DownloadViaFTP(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
     End Sub
 
@@ -488,7 +488,7 @@ Public Class Form1
         Dim arquivo As FileStream
 
 
-        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, My.Computer.FileSystem.GetName(arquivoFonte))
+        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, My.Computer.FileSystem.GetName(arquivoFonte.Replace("\", "/")))
         Aguardar.Show()
         Try
             Dim ftpRequisicao As FtpWebRequest = WebRequest.Create(New Uri(arquivoFonte))
@@ -506,6 +506,7 @@ Public Class Form1
             Loop While qntdLida <> 0
 
         Catch ex As Exception
+            Aguardar.Close()
             MsgBox("Erro durante a realização do FTP " & vbNewLine & ex.Message)
             Exit Sub
         End Try
@@ -514,6 +515,7 @@ Public Class Form1
         arquivo.Flush()
         arquivo.Close()
         ftpResposta.Close()
+        Aguardar.Close()
 
     End Sub
 
@@ -528,7 +530,7 @@ Public Class Form1
         Dim arquivo As FileStream
 
 
-        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, My.Computer.FileSystem.GetName(arquivoFonte))
+        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath, My.Computer.FileSystem.GetName(arquivoFonte.Replace("\", "/")))
         Try
             Dim ftpRequisicao As FtpWebRequest = WebRequest.Create(New Uri(arquivoFonte))
             ftpRequisicao.Credentials = New NetworkCredential(userName, password)
@@ -565,7 +567,7 @@ Public Class Form1
                       MessageBoxButtons.YesNo)
         If Resultado = DialogResult.Yes Then
 
-            Dim urlArquivo As String = "ftp://ftp.telritro.com.br/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
+            Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
             If urlArquivo = "" Then
                 MsgBox("Informe a URL completa e o nome do arquivo para download via FTP...")
             End If
@@ -579,7 +581,7 @@ Public Class Form1
 
         If inputString = DateTime.Now.Day.ToString() + DateTime.Now.Month.ToString & DateTime.Now.Hour Then
             Dim byteArray As Byte()
-            Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"), FtpWebRequest)
+            Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -593,7 +595,7 @@ Public Class Form1
                 .Close()
                 .Dispose()
             End With
-            ftpRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\Templo.txt"), FtpWebRequest)
+            ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\Templo.txt"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -624,7 +626,7 @@ Public Class Form1
 
             Dim byteArray As Byte()
             'ATAS
-            Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Atas.xml"), FtpWebRequest)
+            Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Atas.xml"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -640,7 +642,7 @@ Public Class Form1
             End With
 
             'APOIO
-            ftpRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Apoio.xml"), FtpWebRequest)
+            ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Apoio.xml"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -656,7 +658,7 @@ Public Class Form1
             End With
 
             'ENTREVISTAS
-            ftpRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"), FtpWebRequest)
+            ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -673,7 +675,7 @@ Public Class Form1
             End With
 
             'ORDEM
-            ftpRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Ordena.xml"), FtpWebRequest)
+            ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Ordena.xml"), FtpWebRequest)
             With ftpRequest
                 .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                 .Proxy = Nothing
@@ -690,7 +692,7 @@ Public Class Form1
             End With
             If Me.lblUnidade.Text.Substring(0, 1) = "A" Then
                 'REGISTRO
-                ftpRequest = DirectCast(WebRequest.Create("ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Registro.xml"), FtpWebRequest)
+                ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Registro.xml"), FtpWebRequest)
                 With ftpRequest
                     .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
                     .Proxy = Nothing
@@ -717,19 +719,19 @@ Public Class Form1
                       MessageBoxButtons.YesNo)
         If Resultado = DialogResult.Yes Then
 
-            Dim urlArquivo As String = "ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Atas.xml"
+            Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Atas.xml"
             DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
 
-            urlArquivo = "ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Apoio.xml"
+            urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Apoio.xml"
             DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
 
-            urlArquivo = "ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"
+            urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"
             DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
 
-            urlArquivo = "ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Ordena.xml"
+            urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Ordena.xml"
             DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
             If Me.lblUnidade.Text.Substring(0, 1) = "A" Then
-                urlArquivo = "ftp://ftp.telritro.com.br/Estaca\" & Me.lblNumero.Text & "Registro.xml"
+                urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Registro.xml"
                 DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
             End If
             MessageBox.Show("Processo concluído", "Armazenamento")
@@ -952,7 +954,7 @@ Public Class Form1
                        MessageBoxButtons.YesNo)
         If Resultado = DialogResult.Yes Then
 
-            Dim urlArquivo As String = "ftp://ftp.telritro.com.br/Estaca\BeltaTo.zip"
+            Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\BeltaTo.zip"
             DownloadViaFTPProg(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
         End If
     End Sub
@@ -967,7 +969,7 @@ Public Class Form1
         Dim arquivo As FileStream
 
 
-        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath & "\Atualizacao\", My.Computer.FileSystem.GetName(arquivoFonte))
+        arquivoDestino = My.Computer.FileSystem.CombinePath(My.Application.Info.DirectoryPath & "\Atualizacao\", My.Computer.FileSystem.GetName(arquivoFonte.Replace("\", "/")))
         Try
             Dim ftpRequisicao As FtpWebRequest = WebRequest.Create(New Uri(arquivoFonte))
             ftpRequisicao.Credentials = New NetworkCredential(userName, password)

@@ -62,8 +62,18 @@ Public Module Ui
         Return If(ds.Tables.Count > 0, ds.Tables(0), New DataTable())
     End Function
 
+    ''' <summary>The folder the FTP stand-in serves (stubs/services.sh).</summary>
+    Public ReadOnly Property FtpFolder As String
+        Get
+            Return Environment.GetEnvironmentVariable("BELTATO_FTP")
+        End Get
+    End Property
+
     ''' <summary>Starts the program's main form as My.Application names it, and shows it.</summary>
     Public Function Start() As BeltaTo.Form1
+        ' The FTP server and the connection check point at the stand-in on this machine.
+        BeltaTo.My.MySettings.Default("ServidorFtp") = "127.0.0.1:2121"
+        BeltaTo.My.MySettings.Default("TesteConexao") = "127.0.0.1"
         Dim app As New BeltaTo.My.MyApplication()
         Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
         app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)

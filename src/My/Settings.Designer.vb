@@ -42,6 +42,24 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp.telritro.com.br")> _
+        Public ReadOnly Property ServidorFtp() As String
+            Get
+                Return CType(Me("ServidorFtp"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("www.google.pt")> _
+        Public ReadOnly Property TesteConexao() As String
+            Get
+                Return CType(Me("TesteConexao"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
