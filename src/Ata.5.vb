@@ -47,8 +47,8 @@ Partial Public Class Ata
                 MsgBox("Preencha todos os campos!")
 
             End If
-            ' The file name is Form1.lblNumero.Text followed by atas.xml, so each unit gets its
-            ' own file; Windows treats atas and Atas as the same name.
+            ' The file name is Form1.lblNumero.Text followed by Atas.xml, so each unit gets its
+            ' own file.
             DTAtasG.WriteXml(Application.StartupPath() + "\" + Form1.lblNumero.Text + "Atas.xml")
             CarregaGrid5()
 

@@ -7,7 +7,7 @@ Partial Public Class Ata
 
     Private Sub btnApoios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApoios.Click
         ' Entries of two characters or fewer are rejected. The clear, save and reload below run on
-        ' both branches, so a rejected entry still rewrites apoio.xml with the unchanged table.
+        ' both branches, so a rejected entry still rewrites Apoio.xml with the unchanged table.
         If txtChamado.Text.Length > 2 Then
             Dim linha10 As DataRow = DTApoioG.NewRow
 

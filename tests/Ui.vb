@@ -167,7 +167,7 @@ Public Module Ui
             Dim buttons = AllControls(modal).OfType(Of Button)()
             Dim button = buttons.FirstOrDefault(Function(b) b.Text = CStr(reply))
             If button IsNot Nothing Then
-                button.PerformClick()
+        button.PerformClick()
             ElseIf CStr(reply) = "Close" Then
                 modal.Close()
             Else
@@ -210,22 +210,42 @@ Public Module Ui
     End Sub
 
     ''' <summary>Runs a step that prints, and returns the text of the PDF the printer wrote for it.</summary>
-    Public Function Printed(printing As Action) As String
+    Public Function Printed(printing As Action, Optional documents As Integer = 1) As String
         Dim outbox = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Directory.CreateDirectory(outbox)
         Dim before = Directory.GetFiles(outbox, "*.pdf")
         printing()
         For wait = 1 To 120
-            Dim made = Directory.GetFiles(outbox, "*.pdf").Except(before).FirstOrDefault()
-            If made IsNot Nothing Then
+            Dim made = Directory.GetFiles(outbox, "*.pdf").Except(before).ToList()
+            If made.Count >= documents Then
                 Thread.Sleep(500)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & made & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim text = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
+                Dim text = ""
+                For Each pdf In made
+                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    text &= p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                Next
                 Return text
             End If
             Thread.Sleep(500)
         Next
-        Throw New TimeoutException("nothing was printed")
+        Throw New TimeoutException("not all was printed")
     End Function
+
+    ''' <summary>Clicks a button as the user does, first choosing the tab pages it stands on.</summary>
+    Public Sub Press(button As Button)
+        Dim parent = button.Parent
+        While parent IsNot Nothing
+            Dim page = TryCast(parent, TabPage)
+            If page IsNot Nothing Then CType(page.Parent, TabControl).SelectedTab = page
+            parent = parent.Parent
+        End While
+        Application.DoEvents()
+        button.PerformClick()
+    End Sub
+
+    Public Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
 End Module

@@ -1,0 +1,183 @@
+Imports System.Text.RegularExpressions
+''' <summary>Ata Sacramental, opened from the main window's menu.</summary>
+Public Class AtaTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Finish()
+    End Sub
+
+    Private Shared Function Open(steps As Action(Of BeltaTo.Ata)) As BeltaTo.Form1
+        Dim main = Ui.Start()
+        Ui.Answer(Ui.Work(steps))
+        main.AtaSacramentalToolStripMenuItem.PerformClick()
+        Return main
+    End Function
+
+    Private Shared Sub Data()
+        Ui.NewFolder()
+        Ui.EmptyFiles()
+        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro,
+                      Ui.Day(-2) & "|19:30|Estaca|Ala|Evento passado",
+                      Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca",
+                      Ui.Day(20) & "|19:30|Estaca|Ala|Evento distante")
+        Ui.WriteTable("123Registro.xml", "Registro", Ui.Registro, Ui.Day(5) & "|10:00|Ala|Ala|Noite da ala")
+        Ui.WriteTable("123Ordena.xml", "Ordena", Ui.Ordena, "Pedro Alves|Benção de Crianças|Pai|" & Ui.Day(), "Outro Nome|Benção de Crianças|Pai|" & Ui.Day(7))
+        Ui.WriteTable("123Apoio.xml", "Apoio", Ui.Apoio, Ui.Day() & "|Apoio|Maria Lima|Presidente da Primária", Ui.Day(7) & "|Apoio|Outra Irmã|Professora")
+    End Sub
+
+    Private Shared Function Sorted(grid As DataGridView, column As Integer) As List(Of String)
+        Return Ui.Column(grid, column).OrderBy(Function(x) x).ToList()
+    End Function
+
+    <Fact>
+    Public Sub OpenShowsTheDatesAnnouncementsOrdinancesSustainingsAndMinute()
+        Data()
+        Ui.WriteTable("123Atas.xml", "Atas", "Data|Frequencia|Presidida", Ui.Day() & "|120|Bispo Lima")
+        Dim seen As New Dictionary(Of String, List(Of String))
+        Open(Sub(w)
+                 seen("anuncios") = Sorted(w.dgvAnuncios, 4)
+                 seen("ordena") = Ui.Column(w.dgvOrdena, 0)
+                 seen("apoio") = Ui.Column(w.dgvApoio, 2)
+                 seen("ata") = Ui.Column(w.dgv, 2)
+                 w.dtpFim.Value = Date.Today.AddDays(25)
+                 seen("fim") = Sorted(w.dgvAnuncios, 4)
+                 w.dtpInicio.Value = Date.Today.AddDays(4)
+                 seen("inicio") = Sorted(w.dgvAnuncios, 4)
+                 w.dtpData.Value = Date.Today.AddDays(7)
+                 seen("ordena7") = Ui.Column(w.dgvOrdena, 0)
+                 seen("apoio7") = Ui.Column(w.dgvApoio, 2)
+                 seen("ata7") = Ui.Column(w.dgv, 2)
+             End Sub)
+        Assert.Equal({"Baile da estaca", "Noite da ala"}, seen("anuncios"))
+        Assert.Equal({"Pedro Alves"}, seen("ordena"))
+        Assert.Equal({"Maria Lima"}, seen("apoio"))
+        Assert.Equal({"Bispo Lima"}, seen("ata"))
+        Assert.Equal({"Baile da estaca", "Evento distante", "Noite da ala"}, seen("fim"))
+        Assert.Equal({"Evento distante", "Noite da ala"}, seen("inicio"))
+        Assert.Equal({"Outro Nome"}, seen("ordena7"))
+        Assert.Equal({"Outra Irmã"}, seen("apoio7"))
+        Assert.Empty(seen("ata7"))
+    End Sub
+
+    <Fact>
+    Public Sub GravarSavesOneMinuteADayThatLoadsAndDeletes()
+        Data()
+        Dim loaded = ""
+        Open(Sub(w)
+                 w.txtPresidida.Text = "Bispo Lima"
+                 w.txtPorador.Text = "Irmão Souza"
+                 Ui.Answer("OK")
+                 Ui.Press(w.btnGravar)
+                 Ui.Answer("OK")
+                 Ui.Press(w.btnGravar)
+                 w.dtpData.Value = Date.Today.AddDays(7)
+                 w.txtPresidida.Text = "Bi"
+                 Ui.Answer("OK", "OK")
+                 Ui.Press(w.btnGravar)
+             End Sub)
+        Assert.Contains("Ata Gravada..", Ui.Shown)
+        Assert.Contains("Não é possivel Gerar outra Ata para este dia..", Ui.Shown)
+        Assert.Contains("Preencha todos os campos!", Ui.Shown)
+        Dim saved = Ui.ReadTable("123Atas.xml")
+        Assert.Equal({"Bispo Lima"}, saved.Rows.Cast(Of DataRow).Select(Function(r) r("Presidida")))
+        Ui.Finish()
+
+        Open(Sub(w)
+                 w.txtPresidida.Text = ""
+                 w.dgv.CurrentCell = w.dgv.Rows(0).Cells(0)
+                 Ui.Click(w.dgv)
+                 loaded = w.txtPorador.Text
+                 Ui.Answer("Yes", "OK")
+                 Ui.DoubleClickRow(w.dgvG, 0)
+             End Sub)
+        Assert.Equal("Irmão Souza", loaded)
+        Assert.Equal(0, Ui.ReadTable("123Atas.xml").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SustainingsAndOrdinancesAreRecordedAndDeleted()
+        Ui.NewFolder()
+        Ui.EmptyFiles()
+        Open(Sub(w)
+                 w.txtMembApoio.Text = "Ana Costa"
+                 w.txtChamado.Text = "Secretária"
+                 Ui.Press(w.btnApoios)
+                 w.txtMembro.Text = "Lucas Reis"
+                 w.txtOrdPor.Text = "Pai"
+                 Ui.Press(w.btnConfOrde)
+                 w.txtMembApoio.Text = "Jo"
+                 w.txtChamado.Text = "Jo"
+                 Ui.Answer("OK")
+                 Ui.Press(w.btnApoios)
+                 w.txtMembro.Text = "Jo"
+                 Ui.Answer("OK")
+                 Ui.Press(w.btnConfOrde)
+             End Sub)
+        Assert.Equal(2, Ui.Shown.Where(Function(t) t = "Preencha todos os campos!").Count())
+        Assert.Equal("Ana Costa", Ui.ReadTable("123Apoio.xml").Rows.Cast(Of DataRow).Single()("nome"))
+        Assert.Equal("Lucas Reis", Ui.ReadTable("123Ordena.xml").Rows.Cast(Of DataRow).Single()("nome"))
+        Ui.Finish()
+
+        Dim listed As New List(Of String)
+        Open(Sub(w)
+                 listed.AddRange(Ui.Column(w.dgvApoio, 2).Concat(Ui.Column(w.dgvOrdena, 0)))
+                 Ui.Answer("Yes", "OK")
+                 Ui.DoubleClickRow(w.dgvApoioG, 0)
+                 Ui.Answer("Yes", "OK")
+                 Ui.DoubleClickRow(w.dgvOrdenaG, 0)
+             End Sub)
+        Assert.Equal({"Ana Costa", "Lucas Reis"}, listed)
+        Assert.Equal(0, Ui.ReadTable("123Apoio.xml").Rows.Count)
+        Assert.Equal(0, Ui.ReadTable("123Ordena.xml").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PrintsTheMinutesFrontBackAndInvitations()
+        Data()
+        Dim front = "", back = "", invitations = ""
+        Open(Sub(w)
+                 w.txtPresidida.Text = "Bispo Lima"
+                 w.txtPorador.Text = "Irmão Souza"
+                 w.txtTPOrador.Text = "Fé em Cristo"
+                 front = Ui.Printed(Sub()
+                                        Ui.Answer("Yes", "OK")
+                                        Ui.Press(w.btnImpre)
+                                    End Sub)
+                 back = Ui.Printed(Sub()
+                                       Ui.Answer("Yes", "OK")
+                                       Ui.Press(w.btnImpVerso)
+                                   End Sub)
+                 invitations = Ui.Printed(Sub()
+                                              Ui.Answer("Yes", "OK")
+                                              Ui.Press(w.btnConvite)
+                                          End Sub)
+             End Sub)
+        Assert.Contains("Bispo Lima", front)
+        Assert.Contains("Baile da estaca", front)
+        Assert.Contains("Pedro Alves", front)
+        Assert.Contains("Maria Lima", back)
+        Assert.Contains("Irmão Souza", invitations)
+        Assert.Contains("Fé em Cristo", invitations)
+    End Sub
+
+    <Fact>
+    Public Sub PrintsBlankSheetsAndThePriesthoodMeetingSheet()
+        Data()
+        Dim blank = "", priesthood = ""
+        Open(Sub(w)
+                 w.txtQtd.Text = "2"
+                 w.RadioButton2.Checked = True
+                 blank = Ui.Printed(Sub()
+                                        Ui.Answer("Yes", "OK")
+                                        Ui.Press(w.btnConfirma)
+                                    End Sub, 2)
+                 priesthood = Ui.Printed(Sub()
+                                             Ui.Answer("Yes", "OK")
+                                             Ui.DoubleClick(w.PicSacerdocio)
+                                         End Sub)
+             End Sub)
+        Assert.Equal(2, Regex.Matches(blank, "DESOBRIGAÇÕES").Count)
+        Assert.Contains("Baile da estaca", priesthood)
+    End Sub
+End Class
