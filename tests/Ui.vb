@@ -233,7 +233,7 @@ Public Module Ui
     End Function
 
     ''' <summary>Clicks a button as the user does, first choosing the tab pages it stands on.</summary>
-    Public Sub Press(button As Button)
+    Public Sub Press(button As ButtonBase)
         Dim parent = button.Parent
         While parent IsNot Nothing
             Dim page = TryCast(parent, TabPage)
@@ -241,7 +241,7 @@ Public Module Ui
             parent = parent.Parent
         End While
         Application.DoEvents()
-        button.PerformClick()
+        CObj(button).PerformClick()
     End Sub
 
     Public Sub Click(control As Control)
