@@ -71,6 +71,11 @@ Public Class Form1Tests
         Dim main = Ui.Start()
         Assert.False(main.GroupBox1.Visible)
         Assert.Contains("Templo aberto às terças", main.txtTemplo.Text)
+        Dim clock = Date.Now.AddSeconds(1.5)
+        While Date.Now < clock
+            Application.DoEvents()
+        End While
+        Assert.StartsWith(Ui.Day(), main.Label1.Text)
 
         main.dtpData.Value = Date.Today.AddDays(3)
         Application.DoEvents()
