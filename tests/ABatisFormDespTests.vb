@@ -1,10 +1,6 @@
 ''' <summary>Ata Batismal and Recibos/Comprovantes, opened from the main window's menu.</summary>
 Public Class ABatisFormDespTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     <Fact>
     Public Sub AtaBatismalShowsTheNextDaysAnnouncementsAndPrintsThem()

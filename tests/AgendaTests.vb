@@ -1,42 +1,25 @@
 ''' <summary>Agenda p/Reunião, opened from the main window's menu.</summary>
 Public Class AgendaTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Sub Open(steps As Action(Of BeltaTo.Agenda), Optional config As String = "Centro|123|A|456")
-        Ui.NewFolder(config)
-        Dim unit = config.Split("|"c)(1)
-        Ui.EmptyFiles(unit, "456")
-        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro,
-                      Ui.Day(-3) & "|19:30|Estaca|Ala|Evento passado",
-                      Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca",
-                      Ui.Day(30) & "|19:30|Estaca|Ala|Evento distante")
-        If unit <> "456" Then Ui.WriteTable(unit & "Registro.xml", "Registro", Ui.Registro, Ui.Day(5) & "|10:00|Ala|Ala|Noite da ala")
-        Ui.WriteTable(unit & "Ordena.xml", "Ordena", Ui.Ordena, "Pedro Alves|Benção de Crianças|Pai|" & Ui.Day(), "Outro Nome|Benção de Crianças|Pai|" & Ui.Day(7))
-        Ui.WriteTable(unit & "Apoio.xml", "Apoio", Ui.Apoio, Ui.Day() & "|Apoio|Maria Lima|Presidente da Primária", Ui.Day(7) & "|Apoio|Outra Irmã|Professora")
+        Ui.MeetingData(config)
         Dim main = Ui.Start()
         Ui.Answer(Ui.Work(steps))
         main.AgendaPReuniãoToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Shared Function Sorted(grid As DataGridView, column As Integer) As List(Of String)
-        Return Ui.Column(grid, column).OrderBy(Function(x) x).ToList()
-    End Function
-
     <Fact>
     Public Sub OpenShowsAnnouncementsOrdinancesAndSustainingsAndDatesReloadThem()
         Dim seen As New Dictionary(Of String, List(Of String))
         Open(Sub(w)
-                 seen("anuncios") = Sorted(w.dgvAnuncios, 4)
+                 seen("anuncios") = Ui.Sorted(w.dgvAnuncios, 4)
                  seen("ordena") = Ui.Column(w.dgvOrdena, 0)
                  seen("apoio") = Ui.Column(w.dgvApoio, 2)
                  w.dtpFim.Value = Date.Today.AddDays(35)
-                 seen("fim") = Sorted(w.dgvAnuncios, 4)
+                 seen("fim") = Ui.Sorted(w.dgvAnuncios, 4)
                  w.dtpInicio.Value = Date.Today.AddDays(4)
-                 seen("inicio") = Sorted(w.dgvAnuncios, 4)
+                 seen("inicio") = Ui.Sorted(w.dgvAnuncios, 4)
                  w.dtpData.Value = Date.Today.AddDays(7)
                  seen("ordena7") = Ui.Column(w.dgvOrdena, 0)
                  seen("apoio7") = Ui.Column(w.dgvApoio, 2)

@@ -1,11 +1,7 @@
 Imports System.Text.RegularExpressions
 ''' <summary>Ata Sacramental, opened from the main window's menu.</summary>
 Public Class AtaTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Function Open(steps As Action(Of BeltaTo.Ata)) As BeltaTo.Form1
         Dim main = Ui.Start()
@@ -14,36 +10,20 @@ Public Class AtaTests
         Return main
     End Function
 
-    Private Shared Sub Data()
-        Ui.NewFolder()
-        Ui.EmptyFiles()
-        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro,
-                      Ui.Day(-2) & "|19:30|Estaca|Ala|Evento passado",
-                      Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca",
-                      Ui.Day(20) & "|19:30|Estaca|Ala|Evento distante")
-        Ui.WriteTable("123Registro.xml", "Registro", Ui.Registro, Ui.Day(5) & "|10:00|Ala|Ala|Noite da ala")
-        Ui.WriteTable("123Ordena.xml", "Ordena", Ui.Ordena, "Pedro Alves|Benção de Crianças|Pai|" & Ui.Day(), "Outro Nome|Benção de Crianças|Pai|" & Ui.Day(7))
-        Ui.WriteTable("123Apoio.xml", "Apoio", Ui.Apoio, Ui.Day() & "|Apoio|Maria Lima|Presidente da Primária", Ui.Day(7) & "|Apoio|Outra Irmã|Professora")
-    End Sub
-
-    Private Shared Function Sorted(grid As DataGridView, column As Integer) As List(Of String)
-        Return Ui.Column(grid, column).OrderBy(Function(x) x).ToList()
-    End Function
-
     <Fact>
     Public Sub OpenShowsTheDatesAnnouncementsOrdinancesSustainingsAndMinute()
-        Data()
+        Ui.MeetingData()
         Ui.WriteTable("123Atas.xml", "Atas", "Data|Frequencia|Presidida", Ui.Day() & "|120|Bispo Lima")
         Dim seen As New Dictionary(Of String, List(Of String))
         Open(Sub(w)
-                 seen("anuncios") = Sorted(w.dgvAnuncios, 4)
+                 seen("anuncios") = Ui.Sorted(w.dgvAnuncios, 4)
                  seen("ordena") = Ui.Column(w.dgvOrdena, 0)
                  seen("apoio") = Ui.Column(w.dgvApoio, 2)
                  seen("ata") = Ui.Column(w.dgv, 2)
-                 w.dtpFim.Value = Date.Today.AddDays(25)
-                 seen("fim") = Sorted(w.dgvAnuncios, 4)
+                 w.dtpFim.Value = Date.Today.AddDays(35)
+                 seen("fim") = Ui.Sorted(w.dgvAnuncios, 4)
                  w.dtpInicio.Value = Date.Today.AddDays(4)
-                 seen("inicio") = Sorted(w.dgvAnuncios, 4)
+                 seen("inicio") = Ui.Sorted(w.dgvAnuncios, 4)
                  w.dtpData.Value = Date.Today.AddDays(7)
                  seen("ordena7") = Ui.Column(w.dgvOrdena, 0)
                  seen("apoio7") = Ui.Column(w.dgvApoio, 2)
@@ -62,7 +42,7 @@ Public Class AtaTests
 
     <Fact>
     Public Sub GravarSavesOneMinuteADayThatLoadsAndDeletes()
-        Data()
+        Ui.MeetingData()
         Dim loaded = ""
         Open(Sub(w)
                  w.txtPresidida.Text = "Bispo Lima"
@@ -134,7 +114,7 @@ Public Class AtaTests
 
     <Fact>
     Public Sub PrintsTheMinutesFrontBackAndInvitations()
-        Data()
+        Ui.MeetingData()
         Dim front = "", back = "", invitations = ""
         Open(Sub(w)
                  w.txtPresidida.Text = "Bispo Lima"
@@ -163,7 +143,7 @@ Public Class AtaTests
 
     <Fact>
     Public Sub PrintsBlankSheetsAndThePriesthoodMeetingSheet()
-        Data()
+        Ui.MeetingData()
         Dim blank = "", priesthood = ""
         Open(Sub(w)
                  w.txtQtd.Text = "2"

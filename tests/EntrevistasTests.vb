@@ -1,10 +1,6 @@
 ''' <summary>Entrevistas, opened from the main window's menu.</summary>
 Public Class EntrevistasTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Sub Open(main As BeltaTo.Form1, steps As Action(Of BeltaTo.Entrevistas))
         Ui.Answer(Ui.Work(steps))

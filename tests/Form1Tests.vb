@@ -1,10 +1,6 @@
 ''' <summary>The main window, started as the program starts it.</summary>
 Public Class Form1Tests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     <Fact>
     Public Sub StartShowsTheUnitOfTheConfiguration()

@@ -1,10 +1,6 @@
 ''' <summary>The exchange of the unit's files with the FTP stand-in, from the main window's menu.</summary>
 Public Class FtpTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Function Served(name As String) As String
         Return Path.Combine(Ui.FtpFolder, "Estaca", name)

@@ -1,10 +1,6 @@
 ''' <summary>Calendários (Registro), opened from the main window's menu.</summary>
 Public Class RegistroTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Finish()
-    End Sub
+    Inherits ProgramTest
 
     Private Shared Sub Open(main As BeltaTo.Form1, steps As Action(Of BeltaTo.Registro))
         Ui.Answer(Ui.Work(steps))

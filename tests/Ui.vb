@@ -56,6 +56,27 @@ Public Module Ui
         WriteTable(unit & "Atas.xml", "Atas", "Data|Frequencia|Presidida|Dirigida|Regente|Pianista|HinoAbertura|POracao|HSacramental|POrador|TemaPOrador|SOrador|TemaSOrador|HinoEspecial|UOrador|UHino|OFinal|HinoQuorum|OraQuorum|Preludio|Posludio|Tempo1|Tempo2|Tempo3|Recepcionista|TemaUOrador")
     End Sub
 
+    ''' <summary>
+    ''' A unit's meeting data: the stake's calendar (3 days ago, in 3 and in 30 days), the unit's
+    ''' (in 5 days, an Ala only), and ordinances and sustainings of today and of a week ahead.
+    ''' </summary>
+    Public Sub MeetingData(Optional config As String = "Centro|123|A|456")
+        NewFolder(config)
+        Dim unit = config.Split("|"c)(1)
+        EmptyFiles(unit, "456")
+        WriteTable("456Registro.xml", "Registro", Registro,
+                   Day(-3) & "|19:30|Estaca|Ala|Evento passado",
+                   Day(3) & "|19:30|Estaca|Ala|Baile da estaca",
+                   Day(30) & "|19:30|Estaca|Ala|Evento distante")
+        If unit <> "456" Then WriteTable(unit & "Registro.xml", "Registro", Registro, Day(5) & "|10:00|Ala|Ala|Noite da ala")
+        WriteTable(unit & "Ordena.xml", "Ordena", Ordena, "Pedro Alves|Benção de Crianças|Pai|" & Day(), "Outro Nome|Benção de Crianças|Pai|" & Day(7))
+        WriteTable(unit & "Apoio.xml", "Apoio", Apoio, Day() & "|Apoio|Maria Lima|Presidente da Primária", Day(7) & "|Apoio|Outra Irmã|Professora")
+    End Sub
+
+    Public Function Sorted(grid As DataGridView, index As Integer) As List(Of String)
+        Return Column(grid, index).OrderBy(Function(x) x).ToList()
+    End Function
+
     Public Function ReadTable(file As String) As DataTable
         Dim ds As New DataSet()
         ds.ReadXml(Path.Combine(Folder, file))
