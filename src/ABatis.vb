@@ -354,7 +354,7 @@ Public Class ABatis
                 ' unreadable file is therefore replaced by an empty one.
                 Me.DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
 
             dgvAnuncios.DataSource = DTAnuncios
@@ -371,7 +371,7 @@ Public Class ABatis
 
                         Me.DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then Me.DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
 
                 End If
@@ -383,7 +383,7 @@ Public Class ABatis
 
             ' On the next start this empty file fails ReadXml. The catch above then writes the
             ' empty table into it.
-            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -453,7 +453,7 @@ Public Class ABatis
 
                 Me.DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
 
             dgvAnuncios.DataSource = DTAnuncios
@@ -468,7 +468,7 @@ Public Class ABatis
 
                         Me.DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        Me.DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then Me.DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
 
                 End If
@@ -478,7 +478,7 @@ Public Class ABatis
 
         Else
 
-            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If

@@ -45,9 +45,9 @@ Partial Public Class Agenda
             Try
                 DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                ' If the file cannot be read, it is overwritten with whatever the table holds at
-                ' that point. That can be only the column layout.
-                DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                ' Only an empty file (just created) is rewritten, with the column layout; an
+                ' unreadable one is left as it is.
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
             'Mostra as informações no Grid
             dgvAnuncios.DataSource = DTAnuncios
@@ -59,7 +59,7 @@ Partial Public Class Agenda
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
 
                 End If
@@ -71,7 +71,7 @@ Partial Public Class Agenda
         Else
             ' Application.Exit does not return from this handler, so the remaining loads and
             ' filters below still run.
-            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
 
             Application.Exit()
@@ -90,12 +90,12 @@ Partial Public Class Agenda
             Try
                 DTOrdena.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             'Mostra as informações no Grid
             dgvOrdena.DataSource = DTOrdena
         Else
-            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -111,12 +111,12 @@ Partial Public Class Agenda
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             'Mostra as informações no Grid
             dgvOrdenaG.DataSource = DTOrdenaG
         Else
-            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -133,12 +133,12 @@ Partial Public Class Agenda
             Try
                 DTApoio.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             'Mostra as informações no Grid
             dgvApoio.DataSource = DTApoio
         Else
-            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -155,12 +155,12 @@ Partial Public Class Agenda
             Try
                 DTApoioG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             'Mostra as informações no Grid
             dgvApoioG.DataSource = DTApoioG
         Else
-            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If

@@ -28,9 +28,8 @@ Partial Public Class Agenda
             Try
                 DTAnuncios.ReadXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
             Catch
-                ' If the file cannot be parsed, the table's current contents are written back over
-                ' it.
-                DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
+                ' Only an empty file (just created) is written with the table's column layout.
+                If FileLen(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
             If Form1.wTipUnidade = "A" Then
@@ -38,7 +37,7 @@ Partial Public Class Agenda
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
+                        If FileLen(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
@@ -46,7 +45,7 @@ Partial Public Class Agenda
         Else
             ' A missing file is created empty and the application closes, so the user has to start
             ' it again before records can load.
-            System.IO.File.Create(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
+            System.IO.File.Create(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " + Application.StartupPath + "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -61,11 +60,11 @@ Partial Public Class Agenda
             Try
                 DTOrdena.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             End Try
             dgvOrdena.DataSource = DTOrdena
         Else
-            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " + Application.StartupPath + "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -82,11 +81,11 @@ Partial Public Class Agenda
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             End Try
             dgvOrdenaG.DataSource = DTOrdenaG
         Else
-            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " + Application.StartupPath + "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -101,11 +100,11 @@ Partial Public Class Agenda
             Try
                 DTApoio.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             End Try
             dgvApoio.DataSource = DTApoio
         Else
-            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " + Application.StartupPath + "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -123,11 +122,11 @@ Partial Public Class Agenda
             Try
                 DTApoioG.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             End Try
             dgvApoioG.DataSource = DTApoioG
         Else
-            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+            System.IO.File.Create(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " + Application.StartupPath + "\. Reinicie a aplicação!")
             Application.Exit()
         End If

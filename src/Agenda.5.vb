@@ -84,14 +84,14 @@ Partial Public Class Agenda
         ' Rows are not wrapped and not limited in number.
         Do While wdados <= dgvAnuncios.RowCount - 1
             cont = cont + 20
-            a = dgvAnuncios.Rows(wdados).Cells(0).Value
-            b = dgvAnuncios.Rows(wdados).Cells(1).Value
-            c = dgvAnuncios.Rows(wdados).Cells(2).Value
-            d = dgvAnuncios.Rows(wdados).Cells(3).Value
-            f = dgvAnuncios.Rows(wdados).Cells(4).Value
+            a = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(0).Value)
+            b = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(1).Value)
+            c = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(2).Value)
+            d = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(3).Value)
+            f = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(4).Value)
 
             ' The text column starts at PrintLeft + 300 and DrawString at a point never wraps.
-            ' Cutting to 65 characters keeps the line on the page. The cell must hold a string.
+            ' Cutting to 65 characters keeps the line on the page.
             If f.Length > 65 Then
                 f = f.Substring(0, 65)
             End If

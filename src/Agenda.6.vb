@@ -17,11 +17,11 @@ Partial Public Class Agenda
         Dim existe As Boolean = System.IO.File.Exists(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
         If existe = True Then
             Try
-                ' If the file cannot be read, the Catch writes the table back over the same file,
-                ' replacing its contents with whatever was loaded before the failure.
+                ' If the file cannot be read, the Catch writes the column layout into it only when
+                ' it is empty (just created); other contents are left as they are.
                 DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
 
@@ -35,13 +35,13 @@ Partial Public Class Agenda
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
             End If
         Else
-            Dim fs As FileStream = File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             ' Application.Exit returns to this method, so the steps below still run after the
             ' message.
@@ -61,11 +61,11 @@ Partial Public Class Agenda
             Try
                 DTOrdena.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             dgvOrdena.DataSource = DTOrdena
         Else
-            Dim fs As FileStream = File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -83,11 +83,11 @@ Partial Public Class Agenda
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             dgvOrdenaG.DataSource = DTOrdenaG
         Else
-            Dim fs As FileStream = File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -103,11 +103,11 @@ Partial Public Class Agenda
             Try
                 DTApoio.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             dgvApoio.DataSource = DTApoio
         Else
-            Dim fs As FileStream = File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -124,11 +124,11 @@ Partial Public Class Agenda
             Try
                 DTApoioG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             dgvApoioG.DataSource = DTApoioG
         Else
-            Dim fs As FileStream = File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If

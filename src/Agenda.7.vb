@@ -23,11 +23,11 @@ Partial Public Class Agenda
             'se tiver coneúdo corrompido uma pessoa pode dar um zero no arquivo 
             ' antes de carregar, e isso gera o arquivo novamente sem erro
             Try
-                ' If the read fails, WriteXml saves the table as it now stands over the file,
-                ' replacing the unreadable content.
+                ' If the read fails on an empty file, WriteXml saves the table's column layout
+                ' into it; unreadable content is left as it is.
                 DTAnuncios.ReadXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
             Catch
-                DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
+                If FileLen(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblEstaca.Text) + "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
             ' For unit type "A" the file named by lblNumero is read into the same table, so its
@@ -37,7 +37,7 @@ Partial Public Class Agenda
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
+                        If FileLen(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath + "\" + Trim(Form1.lblNumero.Text) + "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
@@ -65,7 +65,7 @@ Partial Public Class Agenda
             Try
                 DTOrdena.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             End Try
             dgvOrdena.DataSource = DTOrdena
         Else
@@ -84,7 +84,7 @@ Partial Public Class Agenda
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Ordena.xml")
             End Try
             dgvOrdenaG.DataSource = DTOrdenaG
         Else
@@ -105,7 +105,7 @@ Partial Public Class Agenda
             Try
                 DTApoio.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             End Try
             dgvApoio.DataSource = DTApoio
         Else
@@ -124,7 +124,7 @@ Partial Public Class Agenda
             Try
                 DTApoioG.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Apoio.xml")
             End Try
             dgvApoioG.DataSource = DTApoioG
         Else
@@ -339,13 +339,13 @@ Partial Public Class Agenda
         ' Each row advances 20 before drawing. Columns land at x 50, 120, 170, 230 and 340.
         Do While wdados <= dgvAnuncios.RowCount - 1
             lacou13 = lacou13 + 20
-            ' Cells are assigned to String directly, so a DBNull cell, such as one from an element
-            ' missing in the XML, fails the conversion.
-            Reuniao = dgvAnuncios.Rows(wdados).Cells(0).Value
-            Anos = dgvAnuncios.Rows(wdados).Cells(1).Value
-            parte1 = dgvAnuncios.Rows(wdados).Cells(2).Value
-            parte2 = dgvAnuncios.Rows(wdados).Cells(3).Value
-            datapdf = dgvAnuncios.Rows(wdados).Cells(4).Value
+            ' Convert.ToString gives "" for a DBNull cell, such as one from an element missing in
+            ' the XML.
+            Reuniao = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(0).Value)
+            Anos = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(1).Value)
+            parte1 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(2).Value)
+            parte2 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(3).Value)
+            datapdf = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(4).Value)
             ' Event text past 65 characters is dropped; an 80-character event prints only its
             ' first 65.
             If datapdf.Length > 65 Then

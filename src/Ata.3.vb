@@ -81,7 +81,7 @@ Partial Public Class Ata
                 ' structure, and its previous content is lost.
                 DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
 
             dgvAnuncios.DataSource = DTAnuncios
@@ -95,7 +95,7 @@ Partial Public Class Ata
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
 
                 End If
@@ -130,7 +130,7 @@ Partial Public Class Ata
             Try
                 DTOrdena.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
 
             dgvOrdena.DataSource = DTOrdena
@@ -158,7 +158,7 @@ Partial Public Class Ata
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
 
             dgvOrdenaG.DataSource = DTOrdenaG
@@ -184,7 +184,7 @@ Partial Public Class Ata
             Try
                 DTApoio.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
 
             dgvApoio.DataSource = DTApoio
@@ -212,7 +212,7 @@ Partial Public Class Ata
             Try
                 DTApoioG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
 
             dgvApoioG.DataSource = DTApoioG
@@ -263,7 +263,7 @@ Partial Public Class Ata
             Try
                 DTAtas.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             Catch
-                DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml") = 0 Then DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             End Try
 
             dgv.DataSource = DTAtas
@@ -314,7 +314,7 @@ Partial Public Class Ata
             Try
                 DTAtasG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             Catch
-                DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml") = 0 Then DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             End Try
 
             dgvG.DataSource = DTAtasG
@@ -548,7 +548,7 @@ Partial Public Class Ata
         Dim wNome As String = ""
         ' Suggestions come from every stored minute in dgvG, not only the chosen date. The
         ' sacrament hymn, the topics and the timing columns get none.
-        For n = 1 To dgvG.RowCount - 1
+        For n = 0 To dgvG.RowCount - 1
 
             wNome = dgvG.Rows(n).Cells(2).Value.ToString
             With txtPresidida

@@ -168,10 +168,10 @@ Partial Public Class Ata
             ' Cell 0 must convert to a date. It prints as day/month, for example 7 March becomes
             ' 07/03.
             y = Format(CDate(dgvAnuncios.Rows(wdados).Cells(0).Value), "dd") + "/" + Format(CDate(dgvAnuncios.Rows(wdados).Cells(0).Value), "MM")
-            y1 = dgvAnuncios.Rows(wdados).Cells(1).Value
-            x = dgvAnuncios.Rows(wdados).Cells(2).Value
-            z = dgvAnuncios.Rows(wdados).Cells(3).Value
-            w = dgvAnuncios.Rows(wdados).Cells(4).Value
+            y1 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(1).Value)
+            x = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(2).Value)
+            z = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(3).Value)
+            w = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(4).Value)
             ' Descriptions start at x = 40 + 260 = 300, so a 70-character text is cut to its first
             ' 65 characters to stay on the line.
             If w.Length > 65 Then

@@ -45,7 +45,7 @@ Partial Public Class Ata
                 dgvG.Refresh()
             Else
                 MsgBox("Preencha todos os campos!")
-
+                Exit Sub
             End If
             ' The file name is Form1.lblNumero.Text followed by Atas.xml, so each unit gets its
             ' own file.
@@ -96,16 +96,16 @@ Partial Public Class Ata
             Try
                 DTAtas.ReadXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Atas.xml")
             Catch
-                ' An unreadable file is rewritten from the empty table, so the next read finds a
+                ' An empty file is rewritten from the empty table, so the next read finds a
                 ' valid XML layout.
-                DTAtas.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Atas.xml")
+                If FileLen(Application.StartupPath + "\" + Form1.lblNumero.Text + "Atas.xml") = 0 Then DTAtas.WriteXml(Application.StartupPath + "\" + Form1.lblNumero.Text + "Atas.xml")
             End Try
             dgv.DataSource = DTAtas
         Else
 
             ' The new file is empty, and after a restart the read above fails on it and the file
             ' is rewritten with the table layout.
-            IO.File.Create(Application.StartupPath() + "\" + Form1.lblNumero.Text + "Atas.xml")
+            IO.File.Create(Application.StartupPath() + "\" + Form1.lblNumero.Text + "Atas.xml").Close()
             MsgBox("O sistema criou o arquivo Atas.xml na sua pasta " + Application.StartupPath + "\. " + "Reinicie a aplicação!")
             Application.Exit()
         End If

@@ -74,7 +74,7 @@ Partial Public Class Ata
             Try
                 DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
             ' For unit type "A" the unit's own file is read into the same table, so the grid shows
@@ -84,13 +84,13 @@ Partial Public Class Ata
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
             End If
         Else
-            IO.File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            IO.File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             ' Application.Exit does not end this handler; the steps below still run before the
             ' form closes.
@@ -107,11 +107,11 @@ Partial Public Class Ata
             Try
                 DTOrdena.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdena.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             dgvOrdena.DataSource = DTOrdena
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -126,11 +126,11 @@ Partial Public Class Ata
             Try
                 DTOrdenaG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             Catch
-                DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml") = 0 Then DTOrdenaG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
             End Try
             dgvOrdenaG.DataSource = DTOrdenaG
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Ordena.xml").Close()
             MsgBox("O sistema criou o arquivo Ordena.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -145,11 +145,11 @@ Partial Public Class Ata
             Try
                 DTApoio.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoio.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             dgvApoio.DataSource = DTApoio
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -164,11 +164,11 @@ Partial Public Class Ata
             Try
                 DTApoioG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             Catch
-                DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml") = 0 Then DTApoioG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
             End Try
             dgvApoioG.DataSource = DTApoioG
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Apoio.xml").Close()
             MsgBox("O sistema criou o arquivo Apoio.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -205,11 +205,11 @@ Partial Public Class Ata
             Try
                 DTAtas.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             Catch
-                DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml") = 0 Then DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             End Try
             dgv.DataSource = DTAtas
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml").Close()
             MsgBox("O sistema criou o arquivo Atas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -246,11 +246,11 @@ Partial Public Class Ata
             Try
                 DTAtasG.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             Catch
-                DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml") = 0 Then DTAtasG.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             End Try
             dgvG.DataSource = DTAtasG
         Else
-            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+            IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml").Close()
             MsgBox("O sistema criou o arquivo Atas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -407,7 +407,7 @@ Partial Public Class Ata
         'Add "handles" to use the same code with all DataGridView
         Dim temp As Date
         If Not DateTime.TryParse(e.CellValue1, temp) Then
-            e.SortResult = String.Compare(e.CellValue1(0), e.CellValue1)
+            e.SortResult = String.Compare(e.CellValue1, e.CellValue2)
         ElseIf Not DateTime.TryParse(e.CellValue2, temp) Then
             ' The first value is a date and the second is not, so the date sorts first.
             e.SortResult = -1

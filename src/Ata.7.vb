@@ -131,13 +131,13 @@ Partial Public Class Ata
             Try 'carrega dados no arquivo xml E no grid com o Dtatas
                 DTAtas.ReadXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             Catch
-                DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml") = 0 Then DTAtas.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
             End Try
             dgv.DataSource = DTAtas
         Else
             ' The new file is empty and has no XML root, so on the next start ReadXml fails and
             ' the Catch above rewrites it as an empty table.
-            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml")
+            File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Atas.xml").Close()
             MsgBox("O sistema criou o arquivo Atas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -399,10 +399,10 @@ Partial Public Class Ata
                 Me.PageSetupDialog1.PageSettings.Landscape = False
                 Me.PageSetupDialog1.ShowDialog()
 
-                ' txtQtd.Text is converted to Integer here. Non-numeric text throws, and zero or a
-                ' negative number prints nothing. Each pass is a separate Print call, so every
+                ' Val reads txtQtd.Text; empty or non-numeric text, zero or a negative number
+                ' prints nothing. Each pass is a separate Print call, so every
                 ' copy goes out as its own job using the single page setup chosen above.
-                For copia As Integer = 1 To txtQtd.Text
+                For copia As Integer = 1 To Val(txtQtd.Text)
                     Me.m_PrintDocument4.Print()
 
                 Next
@@ -418,7 +418,7 @@ Partial Public Class Ata
                 Me.PageSetupDialog1.PageSettings.Landscape = False
                 Me.PageSetupDialog1.ShowDialog()
 
-                For copia As Integer = 1 To txtQtd.Text
+                For copia As Integer = 1 To Val(txtQtd.Text)
                     Me.m_PrintDocument5.Print()
 
                 Next

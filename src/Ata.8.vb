@@ -131,10 +131,10 @@ Partial Public Class Ata
                 wdata = Format(CDate(dgvAnuncios.Rows.Item(wdados).Cells(0).Value), "dd") & "/" & Format(CDate(dgvAnuncios.Rows.Item(wdados).Cells(0).Value), "MM")
                 ' Cells are read by position 0 to 4, so this order must match the grid's column
                 ' order.
-                whorario = CStr(dgvAnuncios.Rows.Item(wdados).Cells(1).Value)
-                worganizacao = CStr(dgvAnuncios.Rows.Item(wdados).Cells(2).Value)
-                wlocal = CStr(dgvAnuncios.Rows.Item(wdados).Cells(3).Value)
-                wevento = CStr(dgvAnuncios.Rows.Item(wdados).Cells(4).Value)
+                whorario = Convert.ToString(dgvAnuncios.Rows.Item(wdados).Cells(1).Value)
+                worganizacao = Convert.ToString(dgvAnuncios.Rows.Item(wdados).Cells(2).Value)
+                wlocal = Convert.ToString(dgvAnuncios.Rows.Item(wdados).Cells(3).Value)
+                wevento = Convert.ToString(dgvAnuncios.Rows.Item(wdados).Cells(4).Value)
                 ' Cut to 65 characters because the event text starts at x+260 and is not wrapped.
                 If wevento.Length > 65 Then
                     wevento = wevento.Substring(0, 65)
@@ -564,10 +564,9 @@ Partial Public Class Ata
             Try
                 DTAnuncios.ReadXml(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch ex As Exception
-                ' A stake file that exists but fails to load is overwritten with the table as it
-                ' stands. At this point the table holds only the five empty columns, so whatever
-                ' the file held is replaced.
-                DTAnuncios.WriteXml(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                ' A stake file that exists but is empty is written with the table's five empty
+                ' columns; one that holds something else is left as it is.
+                If FileLen(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
             ' Ward rows are added only when the stake file exists, because this block sits inside
@@ -580,10 +579,9 @@ Partial Public Class Ata
                         ' filters below act on both.
                         DTAnuncios.ReadXml(Application.StartupPath() & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch ex As Exception
-                        ' A ward file that fails to load is overwritten with the table as it
-                        ' stands, and by now that table already holds the rows read from the stake
-                        ' file.
-                        DTAnuncios.WriteXml(Application.StartupPath() & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        ' An empty ward file is written with the table's columns alone, without
+                        ' the stake rows the table already holds.
+                        If FileLen(Application.StartupPath() & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath() & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
@@ -591,7 +589,7 @@ Partial Public Class Ata
         Else
             ' Only a missing stake file is created here; a missing ward file is skipped without a
             ' message.
-            System.IO.File.Create(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            System.IO.File.Create(Application.StartupPath() & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath() & "\. Reinicie a aplicação!")
             ' Application.Exit returns to this method, so the steps below still run before the
             ' application closes.

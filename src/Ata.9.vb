@@ -22,9 +22,9 @@ Partial Public Class Ata
                 ' startup folder.
                 DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             Catch
-                ' If the file cannot be parsed, it is replaced by the table as it stands at that
-                ' moment. That is the empty schema, or whatever rows were read before the failure.
-                DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+                ' If the file is empty, it is written with the table's empty schema; one that
+                ' cannot be parsed is left as it is.
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml") = 0 Then DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
             End Try
             dgvAnuncios.DataSource = DTAnuncios
 
@@ -35,7 +35,7 @@ Partial Public Class Ata
                     Try
                         DTAnuncios.ReadXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     Catch
-                        DTAnuncios.WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
+                        If FileLen(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml") = 0 Then DTAnuncios.Clone().WriteXml(Application.StartupPath & "\" & Trim(Form1.lblNumero.Text) & "Registro.xml")
                     End Try
                 End If
                 dgvAnuncios.DataSource = DTAnuncios
@@ -45,7 +45,7 @@ Partial Public Class Ata
 
             ' The new file is empty. On the next start it fails to parse, so the Catch above
             ' writes the table schema into it.
-            IO.File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml")
+            IO.File.Create(Application.StartupPath & "\" & Trim(Form1.lblEstaca.Text) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
 
@@ -160,8 +160,9 @@ Partial Public Class Ata
         Y += 30
         e.Graphics.DrawString("ANÚNCIOS", fontTit, Brushes.Blue, leftMargin + 10, Y, New StringFormat)
 
-        ' Continues from the current wdados, not from 0, so the caller must reset it before each
-        ' print or preview. Each row moves down 20 units.
+        ' Starts from the first row on each render, the preview's and the printer's alike. Each
+        ' row moves down 20 units.
+        wdados = 0
         While wdados <= dgvAnuncios.RowCount - 1
             Y += 20
             Dim data As String = CStr(dgvAnuncios.Rows(wdados).Cells(0).Value)

@@ -65,6 +65,8 @@ Public Class Entrevistas
         tabela.Columns.Add("quem")
         tabela.Columns.Add("membro")
         tabela.Columns.Add("St")
+        ' The date as a date, for the grid's order; Hidden keeps it out of the grid and the file.
+        tabela.Columns.Add("ordem", GetType(Date), "Convert(data, 'System.DateTime')").ColumnMapping = MappingType.Hidden
 
 
         ' caminho fisico do arquivo  
@@ -77,12 +79,12 @@ Public Class Entrevistas
             Catch
                 ' O arquivo não havia sido criado ainda , logo não possui estrutura xml  
                 'Then salvo estrutura do datatable com o arquivo XML 
-                tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml")
+                If FileLen(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml") = 0 Then tabela.WriteXml(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml")
             End Try
             'carrega Gri´do     
             dgvRegistro.DataSource = tabela
         Else
-            System.IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml")
+            System.IO.File.Create(Application.StartupPath & "\" & Form1.lblNumero.Text & "Entrevistas" & ".xml").Close()
             MsgBox("O sistema criou o arquivo Entrevistas.xml na sua pasta " & Application.StartupPath & "\" & ". Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -96,7 +98,7 @@ Public Class Entrevistas
 
         strMembros = ""
 
-        For n = 1 To dgvRegistro.RowCount - 1
+        For n = 0 To dgvRegistro.RowCount - 1
             ' Cells(4) is "membro", by the order the columns are added to tabela.
             strMembros = dgvRegistro.Rows(n).Cells(4).Value.ToString
             With (txtMembro)
@@ -107,7 +109,7 @@ Public Class Entrevistas
         Next n
 
         'Ordenar termo
-        dgvRegistro.Sort(dgvRegistro.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
+        tabela.DefaultView.Sort = "ordem"
 
 
     End Sub
@@ -121,8 +123,8 @@ Public Class Entrevistas
 
             'Atribui qual é a linha
             myRow = tabela.NewRow()
-            ' The date is stored as "dd/MM/yyyy" text, so sorting this column compares the day
-            ' first. For example, 05/12/2024 sorts before 10/01/2024.
+            ' The date is stored as "dd/MM/yyyy" text; the grid is ordered by the hidden "ordem"
+            ' column, its value as a date.
             strData = Format$(CDate(dtpData.Text), "dd/MM/yyyy")
             ' Add values to each of the columns within myRow.
             myRow("data") = strData

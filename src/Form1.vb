@@ -114,7 +114,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        If CDate(Trim(Format(DataAtualizacaoPrograma, "dd/MM/yyyy"))) < CDate(Trim(Format(Date.Now.AddMonths(6), "dd/MM/yyyy"))) Then
+        If CDate(Trim(Format(DataAtualizacaoPrograma, "dd/MM/yyyy"))) > CDate(Trim(Format(Date.Now.AddMonths(-6), "dd/MM/yyyy"))) Then
             Me.lblAtualizacao.ForeColor = Color.White
             Me.lblAtualizacao.Text = "Atualizado em.." & DataAtualizacaoPrograma
         Else
@@ -210,11 +210,11 @@ Public Class Form1
             Try
                 datatable.ReadXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
             Catch
-                datatable.WriteXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+                If FileLen(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml") = 0 Then datatable.WriteXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
             End Try
             dgvAgenda.DataSource = datatable
         Else
-            File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+            File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml").Close()
             MsgBox("O sistema criou o arquivo Entrevistas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -249,11 +249,11 @@ Public Class Form1
 
             Dim urlAnuncios As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
             If Wconexao = 1 Then
-                DownloadViaFTP(urlAnuncios, "telritro.com.br", "<FTP_PASSWORD>")
+                DownloadViaFTP(urlAnuncios, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
             End If
             urlAnuncios = "ftp://" & My.Settings.ServidorFtp & "/Estaca\Templo.txt"
             If Wconexao = 1 Then
-                DownloadViaFTP(urlAnuncios, "telritro.com.br", "<FTP_PASSWORD>")
+                DownloadViaFTP(urlAnuncios, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
             End If
 
         Else
@@ -441,7 +441,7 @@ Public Class Form1
             End Try
             dgvAgenda.DataSource = datatable
         Else
-            File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+            File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml").Close()
             MsgBox("O sistema criou o arquivo Entrevistas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -474,7 +474,7 @@ Public Class Form1
 
     Private Sub PicDow_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicDow.DoubleClick
         Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"
-        DownloadViaFTP(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+        DownloadViaFTP(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
     End Sub
 
 
@@ -506,6 +506,8 @@ Public Class Form1
             Loop While qntdLida <> 0
 
         Catch ex As Exception
+            If arquivo IsNot Nothing Then arquivo.Close()
+            If ftpResposta IsNot Nothing Then ftpResposta.Close()
             Aguardar.Close()
             MsgBox("Erro durante a realização do FTP " & vbNewLine & ex.Message)
             Exit Sub
@@ -549,6 +551,8 @@ Public Class Form1
             MsgBox("Download completo! " & vbNewLine & "Dados da Ala " & Me.lblUnidade.Text & vbNewLine)
 
         Catch ex As Exception
+            If arquivo IsNot Nothing Then arquivo.Close()
+            If ftpResposta IsNot Nothing Then ftpResposta.Close()
             MsgBox("Erro durante a realização do FTP " & vbNewLine & ex.Message)
             Exit Sub
         End Try
@@ -571,7 +575,7 @@ Public Class Form1
             If urlArquivo = "" Then
                 MsgBox("Informe a URL completa e o nome do arquivo para download via FTP...")
             End If
-            DownloadViaFTP(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTP(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
         End If
 
     End Sub
@@ -579,11 +583,11 @@ Public Class Form1
     Private Sub DisponibilizarCalendárioDaEstacaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisponibilizarCalendárioDaEstacaToolStripMenuItem.Click
         Dim inputString As String = InputBox("Informe o código de envio: ", "Permissão", "", -1, -1)
 
-        If inputString = DateTime.Now.Day.ToString() + DateTime.Now.Month.ToString & DateTime.Now.Hour Then
+        If My.Settings.CodigoEnvio <> "" AndAlso inputString = My.Settings.CodigoEnvio Then
             Dim byteArray As Byte()
             Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Trim(lblEstaca.Text) & "Registro.xml"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -597,7 +601,7 @@ Public Class Form1
             End With
             ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\Templo.txt"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -628,7 +632,7 @@ Public Class Form1
             'ATAS
             Dim ftpRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Atas.xml"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -644,7 +648,7 @@ Public Class Form1
             'APOIO
             ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Apoio.xml"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -660,7 +664,7 @@ Public Class Form1
             'ENTREVISTAS
             ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -677,7 +681,7 @@ Public Class Form1
             'ORDEM
             ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Ordena.xml"), FtpWebRequest)
             With ftpRequest
-                .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                 .Proxy = Nothing
                 .Method = WebRequestMethods.Ftp.UploadFile
             End With
@@ -694,7 +698,7 @@ Public Class Form1
                 'REGISTRO
                 ftpRequest = DirectCast(WebRequest.Create("ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Registro.xml"), FtpWebRequest)
                 With ftpRequest
-                    .Credentials = New NetworkCredential("telritro.com.br", "<FTP_PASSWORD>")
+                    .Credentials = New NetworkCredential(My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
                     .Proxy = Nothing
                     .Method = WebRequestMethods.Ftp.UploadFile
                 End With
@@ -720,19 +724,19 @@ Public Class Form1
         If Resultado = DialogResult.Yes Then
 
             Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Atas.xml"
-            DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTPAla(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
 
             urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Apoio.xml"
-            DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTPAla(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
 
             urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Entrevistas.xml"
-            DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTPAla(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
 
             urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Ordena.xml"
-            DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTPAla(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
             If Me.lblUnidade.Text.Substring(0, 1) = "A" Then
                 urlArquivo = "ftp://" & My.Settings.ServidorFtp & "/Estaca\" & Me.lblNumero.Text & "Registro.xml"
-                DownloadViaFTPAla(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+                DownloadViaFTPAla(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
             End If
             MessageBox.Show("Processo concluído", "Armazenamento")
         End If
@@ -819,7 +823,7 @@ Public Class Form1
         j = j + 20
 
 
-        While (Me.wdados <= (Me.dgvAgenda.RowCount - 1))
+        While (Me.wdados <= (Me.dgvAgenda.RowCount - 1)) And j + 40 <= YMf
             j = j + 20
 
             ' Recebendo Campos
@@ -864,7 +868,7 @@ Public Class Form1
         ' Linhas em branco separodos como espaco da folha '
         i += 1
 
-        yPosition = yPosition + 20
+        yPosition = j
 
         e.Graphics.DrawLine(p, XMi, yPosition, XMf, yPosition)
         e.Graphics.DrawLine(p, XMf, 110, XMf, yPosition)
@@ -873,6 +877,8 @@ Public Class Form1
         i += 1
 
         e.Graphics.DrawImage(My.Resources._6261_64x64, 50, 30, 90, 70)
+        e.HasMorePages = Me.wdados < Me.dgvAgenda.RowCount
+        If Not e.HasMorePages Then Me.wdados = 0
     End Sub
 
 
@@ -955,7 +961,7 @@ Public Class Form1
         If Resultado = DialogResult.Yes Then
 
             Dim urlArquivo As String = "ftp://" & My.Settings.ServidorFtp & "/Estaca\BeltaTo.zip"
-            DownloadViaFTPProg(urlArquivo, "telritro.com.br", "<FTP_PASSWORD>")
+            DownloadViaFTPProg(urlArquivo, My.Settings.UsuarioFtp, My.Settings.SenhaFtp)
         End If
     End Sub
 
@@ -989,6 +995,8 @@ Public Class Form1
             MsgBox("Download completo! " & vbNewLine & "Calendário da Estaca Torlaro" & vbNewLine & " em " & arquivoDestino)
 
         Catch ex As Exception
+            If arquivo IsNot Nothing Then arquivo.Close()
+            If ftpResposta IsNot Nothing Then ftpResposta.Close()
             MsgBox("Erro durante a realização do FTP " & vbNewLine & ex.Message)
             Exit Sub
         End Try

@@ -29,9 +29,10 @@ Public Class FormDesp
 
     Private Sub btnImpre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpre.Click
 
-        ' Every dot becomes a comma before the text is converted by CDec and FormatCurrency, which
-        ' read it with the current culture.
-        txtValor.Text = Replace(txtValor.Text, ".", ",")
+        ' A dot becomes the decimal comma when the text has no comma (a dot beside a comma
+        ' groups thousands) before CDec and FormatCurrency read it with the current culture.
+        If InStr(txtValor.Text, ",") = 0 Then txtValor.Text = Replace(txtValor.Text, ".", ",")
+        If Not IsNumeric(txtValor.Text) Then MsgBox("Valor inválido!") : Exit Sub
         ' The DialogResult is turned into its number through CStr. 6 is DialogResult.Yes.
         Dim wResposta As Integer = CStr(MessageBox.Show("Confirma Impressão do Formulário? ", "Formulário de Despesas", MessageBoxButtons.YesNo))
         ' Both branches open page setup and then the preview. The answer only changes whether the

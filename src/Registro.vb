@@ -119,14 +119,14 @@ Public Class Registro
             Try
                 DBEstaca.ReadXml(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml")
             Catch
-                DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml")
+                If FileLen(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml") = 0 Then DBEstaca.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml")
             End Try
 
             dgvRegistro.DataSource = DBEstaca
         Else
             ' This only creates an empty file and then exits. The table is first written into it
             ' on the next start, through the Catch above.
-            System.IO.File.Create(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml")
+            System.IO.File.Create(Application.StartupPath & "\" & Trim(Form1.wNumEstaca) & "Registro.xml").Close()
             MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
             Application.Exit()
         End If
@@ -140,12 +140,12 @@ Public Class Registro
                 Try
                     DBAla.ReadXml(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml")
                 Catch
-                    DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml")
+                    If FileLen(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml") = 0 Then DBAla.WriteXml(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml")
 
                 End Try
                 dgvRegAla.DataSource = DBAla
             Else
-                System.IO.File.Create(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml")
+                System.IO.File.Create(Application.StartupPath & "\" & Trim(Form1.wNumUnidade) & "Registro.xml").Close()
                 MsgBox("O sistema criou o arquivo registro.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
                 Application.Exit()
             End If
@@ -314,8 +314,8 @@ Public Class Registro
         ' current sort.
         While wdados <= dgvRegistro.RowCount - 1
 
-            ' Only the month is compared, so rows from that month in any year are printed.
-            If Month(dtpData.Value) = Month(dgvRegistro.Rows(wdados).Cells(0).Value) Then
+            ' Only rows of the chosen month and year are printed.
+            If Month(dtpData.Value) = Month(dgvRegistro.Rows(wdados).Cells(0).Value) And Year(dtpData.Value) = Year(dgvRegistro.Rows(wdados).Cells(0).Value) Then
                 nMul = nMul + 20  'imprimi os itens
                 wCabeca = Format(CDate(dgvRegistro.Rows(wdados).Cells(0).Value), "dd") & "/" & Format(CDate(dgvRegistro.Rows(wdados).Cells(0).Value), "MM")
                 wData = dgvRegistro.Rows(wdados).Cells(1).Value
@@ -346,7 +346,7 @@ Public Class Registro
         ' When dgvRegAla is unbound, RowCount is 0, so only the heading prints.
         While wdados <= dgvRegAla.RowCount - 1
 
-            If Month(dtpData.Value) = Month(dgvRegAla.Rows(wdados).Cells(0).Value) Then
+            If Month(dtpData.Value) = Month(dgvRegAla.Rows(wdados).Cells(0).Value) And Year(dtpData.Value) = Year(dgvRegAla.Rows(wdados).Cells(0).Value) Then
                 nMul = nMul + 20  'imprimi os itens
                 wCabeca = Format(CDate(dgvRegAla.Rows(wdados).Cells(0).Value), "dd") & "/" & Format(CDate(dgvRegAla.Rows(wdados).Cells(0).Value), "MM")
                 wData = dgvRegAla.Rows(wdados).Cells(1).Value

@@ -33,13 +33,25 @@ Public Class ABatisFormDespTests
     End Sub
 
     <Fact>
+    Public Sub AtaBatismalGivesAnEmptyUnitCalendarNoStakeEvents()
+        Ui.NewFolder()
+        Ui.EmptyFiles()
+        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro, Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca")
+        File.WriteAllText(Path.Combine(Ui.Folder, "123Registro.xml"), "")
+        Dim main = Ui.Start()
+        Ui.Answer("Close")
+        main.AtaBatismalToolStripMenuItem.PerformClick()
+        Assert.Equal(0, Ui.ReadTable("123Registro.xml").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub ThePaymentRequestShowsTheValueInFiguresAndWords()
         Ui.NewFolder()
         Ui.EmptyFiles()
         Dim main = Ui.Start()
         Dim text = ""
         Ui.Answer(Ui.Work(Of BeltaTo.FormDesp)(Sub(w)
-                                                   w.txtValor.Text = "1234,56"
+                                                   w.txtValor.Text = "1.234,56"
                                                    w.txtDescricao.Text = "Lanche da primária"
                                                    text = Ui.Printed(Sub()
                                                                          Ui.Answer("Yes", "OK", Ui.Work(Of PrintPreviewDialog)(Sub(p) Ui.PrintFromPreview(p)))
@@ -52,6 +64,15 @@ Public Class ABatisFormDespTests
         Assert.Contains("R$ 1.23", text)
         Assert.Contains("Mil, Duzentos e Trinta e Quatro Reais e Cinquenta e Seis", text)
         Assert.Contains("Lanche da primária", text)
+
+        Ui.Answer(Ui.Work(Of BeltaTo.FormDesp)(Sub(w)
+                                                   w.txtValor.Text = "doze"
+                                                   Ui.Answer("OK")
+                                                   w.btnImpre.PerformClick()
+                                               End Sub))
+        main.RecibosComprovantesToolStripMenuItem.PerformClick()
+        Assert.Contains("Valor inválido!", Ui.Shown)
+        Assert.DoesNotContain(Ui.Shown, Function(t) t.StartsWith("failed"))
     End Sub
 
     <Fact>

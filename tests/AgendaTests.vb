@@ -2,8 +2,9 @@
 Public Class AgendaTests
     Inherits ProgramTest
 
-    Private Shared Sub Open(steps As Action(Of BeltaTo.Agenda), Optional config As String = "Centro|123|A|456")
+    Private Shared Sub Open(steps As Action(Of BeltaTo.Agenda), Optional config As String = "Centro|123|A|456", Optional data As Action = Nothing)
         Ui.MeetingData(config)
+        If data IsNot Nothing Then data()
         Dim main = Ui.Start()
         Ui.Answer(Ui.Work(steps))
         main.AgendaPReuniãoToolStripMenuItem.PerformClick()
@@ -31,6 +32,17 @@ Public Class AgendaTests
         Assert.Equal({"Evento distante", "Noite da ala"}, seen("inicio"))
         Assert.Equal({"Outro Nome"}, seen("ordena7"))
         Assert.Equal({"Outra Irmã"}, seen("apoio7"))
+    End Sub
+
+    <Fact>
+    Public Sub OpenAndADateChangeKeepAnUnreadableFile()
+        Open(Sub(w) w.dtpData.Value = Date.Today.AddDays(7), data:=Sub()
+                                                                   File.WriteAllText(Path.Combine(Ui.Folder, "123Apoio.xml"), "<DocumentElement><Apoio>")
+                                                                   File.WriteAllText(Path.Combine(Ui.Folder, "123Registro.xml"), "")
+                                                               End Sub)
+        ' The unit's empty calendar gets the columns, not the stake's events.
+        Assert.Equal(0, Ui.ReadTable("123Registro.xml").Rows.Count)
+        Assert.Equal("<DocumentElement><Apoio>", File.ReadAllText(Path.Combine(Ui.Folder, "123Apoio.xml")))
     End Sub
 
     <Fact>
@@ -110,7 +122,8 @@ Public Class AgendaTests
                  w.txtSessao.Text = "Sessão de Sábado"
                  print(w, w.btnImp)
                  print(w, w.btnApoioAge)
-             End Sub, "Norte|456|E|456")
+             End Sub, "Norte|456|E|456",
+             Sub() Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro, Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca", Ui.Day(4) & "|20:00|Estaca|Ala"))
         Assert.Contains("Agenda de Reunião ( Fé )", printed(0))
         Assert.Contains("Presidente Alves", printed(0))
         Assert.Contains("Baile da estaca", printed(0))

@@ -53,10 +53,10 @@ Public Class AtaTests
                  Ui.Press(w.btnGravar)
                  w.dtpData.Value = Date.Today.AddDays(7)
                  w.txtPresidida.Text = "Bi"
-                 Ui.Answer("OK", "OK")
+                 Ui.Answer("OK")
                  Ui.Press(w.btnGravar)
              End Sub)
-        Assert.Contains("Ata Gravada..", Ui.Shown)
+        Assert.Single(Ui.Shown.Where(Function(t) t = "Ata Gravada.."))
         Assert.Contains("Não é possivel Gerar outra Ata para este dia..", Ui.Shown)
         Assert.Contains("Preencha todos os campos!", Ui.Shown)
         Dim saved = Ui.ReadTable("123Atas.xml")
@@ -73,6 +73,17 @@ Public Class AtaTests
              End Sub)
         Assert.Equal("Irmão Souza", loaded)
         Assert.Equal(0, Ui.ReadTable("123Atas.xml").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OpenAndADateChangeKeepAnUnreadableFile()
+        Ui.MeetingData()
+        File.WriteAllText(Path.Combine(Ui.Folder, "123Apoio.xml"), "<DocumentElement><Apoio>")
+        File.WriteAllText(Path.Combine(Ui.Folder, "123Registro.xml"), "")
+        Open(Sub(w) w.dtpData.Value = Date.Today.AddDays(7))
+        ' The unit's empty calendar gets the columns, not the stake's events.
+        Assert.Equal(0, Ui.ReadTable("123Registro.xml").Rows.Count)
+        Assert.Equal("<DocumentElement><Apoio>", File.ReadAllText(Path.Combine(Ui.Folder, "123Apoio.xml")))
     End Sub
 
     <Fact>
@@ -115,6 +126,8 @@ Public Class AtaTests
     <Fact>
     Public Sub PrintsTheMinutesFrontBackAndInvitations()
         Ui.MeetingData()
+        ' An event with no text does not stop the printing.
+        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro, Ui.Day(3) & "|19:30|Estaca|Ala|Baile da estaca", Ui.Day(4) & "|20:00|Estaca|Ala")
         Dim front = "", back = "", invitations = ""
         Open(Sub(w)
                  w.txtPresidida.Text = "Bispo Lima"
@@ -144,8 +157,11 @@ Public Class AtaTests
     <Fact>
     Public Sub PrintsBlankSheetsAndThePriesthoodMeetingSheet()
         Ui.MeetingData()
-        Dim blank = "", priesthood = ""
+        Dim blank = "", priesthood = "", previewed = ""
         Open(Sub(w)
+                 w.txtQtd.Text = ""
+                 Ui.Answer("Yes", "OK")
+                 Ui.Press(w.btnConfirma)
                  w.txtQtd.Text = "2"
                  w.RadioButton2.Checked = True
                  blank = Ui.Printed(Sub()
@@ -156,8 +172,14 @@ Public Class AtaTests
                                              Ui.Answer("Yes", "OK")
                                              Ui.DoubleClick(w.PicSacerdocio)
                                          End Sub)
+                 previewed = Ui.Printed(Sub()
+                                            Ui.Answer("No", "OK", Ui.Work(Of PrintPreviewDialog)(Sub(p) Ui.PrintFromPreview(p)))
+                                            Ui.DoubleClick(w.PicSacerdocio)
+                                        End Sub)
              End Sub)
+        Assert.DoesNotContain(Ui.Shown, Function(t) t.StartsWith("failed"))
         Assert.Equal(2, Regex.Matches(blank, "DESOBRIGAÇÕES").Count)
         Assert.Contains("Baile da estaca", priesthood)
+        Assert.Contains("Baile da estaca", previewed)
     End Sub
 End Class

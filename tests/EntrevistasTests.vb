@@ -28,6 +28,29 @@ Public Class EntrevistasTests
     End Sub
 
     <Fact>
+    Public Sub InterviewsAreListedByDateAndAMissingFileIsCreated()
+        Ui.NewFolder()
+        Ui.EmptyFiles()
+        Ui.WriteTable("123Entrevistas.xml", "Entrevistas", Ui.Entrevistas,
+                      "10/02/2025|10:00|Recomendação|Bispo|Fevereiro|",
+                      "20/01/2025|10:00|Recomendação|Bispo|Janeiro|")
+        Dim main = Ui.Start()
+        Dim listed As List(Of String) = Nothing
+        Open(main, Sub(w) listed = Ui.Column(w.dgvRegistro, 4))
+        Assert.Equal({"Janeiro", "Fevereiro"}, listed)
+
+        File.Delete(Path.Combine(Ui.Folder, "123Entrevistas.xml"))
+        Ui.Answer("OK")
+        Try
+            main.EntrevistasToolStripMenuItem.PerformClick()
+        Catch ex As ObjectDisposedException
+            ' Application.Exit, after the message, has closed the window before it is shown.
+        End Try
+        Assert.Contains(Ui.Shown, Function(t) t.StartsWith("O sistema criou o arquivo Entrevistas.xml"))
+        Assert.True(File.Exists(Path.Combine(Ui.Folder, "123Entrevistas.xml")))
+    End Sub
+
+    <Fact>
     Public Sub AShortNameIsRefused()
         Ui.NewFolder()
         Ui.EmptyFiles()

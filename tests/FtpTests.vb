@@ -34,6 +34,18 @@ Public Class FtpTests
         Serve("456Registro.xml", "<DocumentElement />")
         Ui.DoubleClick(main.PicDow)
         Assert.Equal("<DocumentElement />", File.ReadAllText(Local("456Registro.xml")))
+
+        ' The user and password are the settings' own.
+        BeltaTo.My.MySettings.Default("SenhaFtp") = "outra"
+        Try
+            Serve("456Registro.xml", "<Novo />")
+            Ui.Answer("OK")
+            Ui.DoubleClick(main.PicDow)
+            Assert.Contains(Ui.Shown, Function(t) t.StartsWith("Erro durante a realização do FTP"))
+            Assert.Equal("<DocumentElement />", File.ReadAllText(Local("456Registro.xml")))
+        Finally
+            BeltaTo.My.MySettings.Default("SenhaFtp") = "<FTP_PASSWORD>"
+        End Try
     End Sub
 
     <Fact>
@@ -58,12 +70,15 @@ Public Class FtpTests
             File.Delete(Served(name))
         Next
         Dim main = Ui.Start()
-        Ui.Answer("0000", "OK")
-        main.DisponibilizarCalendárioDaEstacaToolStripMenuItem.PerformClick()
-        Assert.Contains("Senha inválida", Ui.Shown)
+        BeltaTo.My.MySettings.Default("CodigoEnvio") = "8642"
+        For Each guess In {"0000", Date.Now.Day.ToString() & Date.Now.Month.ToString() & Date.Now.Hour.ToString()}
+            Ui.Answer(guess, "OK")
+            main.DisponibilizarCalendárioDaEstacaToolStripMenuItem.PerformClick()
+        Next
+        Assert.Equal(2, Ui.Shown.Where(Function(t) t = "Senha inválida").Count())
         Assert.False(File.Exists(Served("456Registro.xml")))
 
-        Ui.Answer(Date.Now.Day.ToString() & Date.Now.Month.ToString() & Date.Now.Hour.ToString(), "OK")
+        Ui.Answer("8642", "OK")
         main.DisponibilizarCalendárioDaEstacaToolStripMenuItem.PerformClick()
         Assert.Contains("Processo concluído", Ui.Shown)
         Assert.Equal(File.ReadAllText(Local("456Registro.xml")), File.ReadAllText(Served("456Registro.xml")))

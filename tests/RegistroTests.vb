@@ -69,7 +69,8 @@ Public Class RegistroTests
     Public Sub PrintsTheMonthsEventsOfBothCalendars()
         Ui.NewFolder()
         Ui.EmptyFiles()
-        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro, Ui.Day() & "|19:30|Estaca|Ala|Baile da estaca")
+        Ui.WriteTable("456Registro.xml", "Registro", Ui.Registro, Ui.Day() & "|19:30|Estaca|Ala|Baile da estaca",
+                      Format(Date.Today.AddYears(-1), "dd/MM/yyyy") & "|19:30|Estaca|Ala|Baile do ano passado")
         Ui.WriteTable("123Registro.xml", "Registro", Ui.Registro, Ui.Day() & "|19:30|Ala|Ala|Noite da ala")
         Dim main = Ui.Start()
         Dim text = ""
@@ -79,5 +80,6 @@ Public Class RegistroTests
                                             End Sub))
         Assert.Contains("Baile da estaca", text)
         Assert.Contains("Noite da ala", text)
+        Assert.DoesNotContain("Baile do ano passado", text)
     End Sub
 End Class

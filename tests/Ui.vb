@@ -123,9 +123,6 @@ Public Module Ui
             drain.ShowDialog()
         End Using
         If Clock IsNot Nothing Then Clock.Dispose() : Clock = Nothing
-        ' The program leaves the streams of the files it creates open until it ends.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>

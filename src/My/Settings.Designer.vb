@@ -60,6 +60,33 @@ Namespace My
                 Return CType(Me("TesteConexao"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("telritro.com.br")> _
+        Public ReadOnly Property UsuarioFtp() As String
+            Get
+                Return CType(Me("UsuarioFtp"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("<FTP_PASSWORD>")> _
+        Public ReadOnly Property SenhaFtp() As String
+            Get
+                Return CType(Me("SenhaFtp"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property CodigoEnvio() As String
+            Get
+                Return CType(Me("CodigoEnvio"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
