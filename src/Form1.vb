@@ -19,7 +19,7 @@ Public Class Form1
     Private wLinhas As Integer = 0
     Private WithEvents m_PrintDocument As System.Drawing.Printing.PrintDocument
     Private WithEvents m_PrintDocument2 As System.Drawing.Printing.PrintDocument
-    Private datatable As DataTable
+    Private DTEntrevistas As DataTable
 
     Public Sub CarregaGrid()
         Try
@@ -198,21 +198,21 @@ Public Class Form1
 
         End If
 
-        datatable = New DataTable("Entrevistas")
-        datatable.Columns.Add("data")
-        datatable.Columns.Add("hor")
-        datatable.Columns.Add("tipo")
-        datatable.Columns.Add("quem")
-        datatable.Columns.Add("membro")
-        datatable.Columns.Add("St")
+        DTEntrevistas = New DataTable("Entrevistas")
+        DTEntrevistas.Columns.Add("data")
+        DTEntrevistas.Columns.Add("hor")
+        DTEntrevistas.Columns.Add("tipo")
+        DTEntrevistas.Columns.Add("quem")
+        DTEntrevistas.Columns.Add("membro")
+        DTEntrevistas.Columns.Add("St")
 
         If IO.File.Exists(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml") Then
             Try
-                datatable.ReadXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+                DTEntrevistas.ReadXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
             Catch
-                If FileLen(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml") = 0 Then datatable.WriteXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+                If FileLen(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml") = 0 Then DTEntrevistas.WriteXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
             End Try
-            dgvAgenda.DataSource = datatable
+            dgvAgenda.DataSource = DTEntrevistas
         Else
             File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml").Close()
             MsgBox("O sistema criou o arquivo Entrevistas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
@@ -425,21 +425,21 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
-        datatable = New DataTable("Entrevistas")
-        datatable.Columns.Add("data")
-        datatable.Columns.Add("hor")
-        datatable.Columns.Add("tipo")
-        datatable.Columns.Add("quem")
-        datatable.Columns.Add("membro")
-        datatable.Columns.Add("St")
+    Private Sub dtpData_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
+        DTEntrevistas = New DataTable("Entrevistas")
+        DTEntrevistas.Columns.Add("data")
+        DTEntrevistas.Columns.Add("hor")
+        DTEntrevistas.Columns.Add("tipo")
+        DTEntrevistas.Columns.Add("quem")
+        DTEntrevistas.Columns.Add("membro")
+        DTEntrevistas.Columns.Add("St")
 
         If IO.File.Exists(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml") Then
             Try
-                datatable.ReadXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
+                DTEntrevistas.ReadXml(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml")
             Catch
             End Try
-            dgvAgenda.DataSource = datatable
+            dgvAgenda.DataSource = DTEntrevistas
         Else
             File.Create(Application.StartupPath & "\" & lblNumero.Text & "Entrevistas.xml").Close()
             MsgBox("O sistema criou o arquivo Entrevistas.xml na sua pasta " & Application.StartupPath & "\. Reinicie a aplicação!")
@@ -909,14 +909,14 @@ Public Class Form1
             DTApoio.Columns.Add("Chamado")
             DTApoio.WriteXml(Application.StartupPath & "\" & Me.lblNumero.Text & "Apoio.xml")
 
-            datatable = New DataTable("Entrevistas")
-            datatable.Columns.Add("data")
-            datatable.Columns.Add("hor")
-            datatable.Columns.Add("tipo")
-            datatable.Columns.Add("quem")
-            datatable.Columns.Add("membro")
-            datatable.Columns.Add("St")
-            datatable.WriteXml(Application.StartupPath & "\" & Me.lblNumero.Text & "Entrevistas.xml")
+            DTEntrevistas = New DataTable("Entrevistas")
+            DTEntrevistas.Columns.Add("data")
+            DTEntrevistas.Columns.Add("hor")
+            DTEntrevistas.Columns.Add("tipo")
+            DTEntrevistas.Columns.Add("quem")
+            DTEntrevistas.Columns.Add("membro")
+            DTEntrevistas.Columns.Add("St")
+            DTEntrevistas.WriteXml(Application.StartupPath & "\" & Me.lblNumero.Text & "Entrevistas.xml")
 
             DTAtas = New DataTable("Atas")
             DTAtas.Columns.Add("Data")

@@ -3,8 +3,7 @@ Public Class UnidadeCfg
     Private Sub btnGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGravar.Click
         Dim resp As Integer = MessageBox.Show("Confirma os Dados? ", "Registro de Unidades", MessageBoxButtons.YesNo)
 
-        ' 6 is DialogResult.Yes.
-        If resp = 6 Then
+        If resp = DialogResult.Yes Then
             Dim strConfig As String = ""
             Dim sw As StreamWriter
 

@@ -185,7 +185,7 @@ Public Module Ui
             Dim buttons = AllControls(modal).OfType(Of Button)()
             Dim button = buttons.FirstOrDefault(Function(b) b.Text = CStr(reply))
             If button IsNot Nothing Then
-        button.PerformClick()
+                button.PerformClick()
             ElseIf CStr(reply) = "Close" Then
                 modal.Close()
             Else
