@@ -207,9 +207,8 @@ Public Class Registro
     Private Sub dgvRegistro_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRegistro.DoubleClick
         Try
 
-            ' DialogResult.Yes and vbYes both equal 6. When the grid is empty, CurrentRow is
-            ' Nothing, which lands in the Catch.
-            Dim resultado As Integer = CType(MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegistro.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo), String)
+            ' When the grid is empty, CurrentRow is Nothing, which lands in the Catch.
+            Dim resultado As Integer = MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegistro.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo)
             If (resultado = vbYes) Then
                 ' Deleting the row's bound item removes its DataRow, and WriteXml then omits it.
                 CType(dgvRegistro.CurrentRow.DataBoundItem, DataRowView).Delete()
@@ -228,7 +227,7 @@ Public Class Registro
     Private Sub dgvRegAla_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvRegAla.DoubleClick
         Try
 
-            Dim resultado As Integer = CType(MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegAla.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo), String)
+            Dim resultado As Integer = MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegAla.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo)
             If (resultado = vbYes) Then
                 CType(dgvRegAla.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -246,7 +245,7 @@ Public Class Registro
     Private Sub btnAnuncios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnuncios.Click
         ' Yes prints straight after page setup. No shows the preview instead, and only that branch
         ' gives the preview dialog the document.
-        Dim resultado As Integer = CType(MessageBox.Show("Confirma Impressão dos Eventos do Mês? ", "Atividades do Mês", MessageBoxButtons.YesNo), String)
+        Dim resultado As Integer = MessageBox.Show("Confirma Impressão dos Eventos do Mês? ", "Atividades do Mês", MessageBoxButtons.YesNo)
         If (resultado = vbYes) Then
             ' A new document is made on every click. Because the field is WithEvents, PrintPage
             ' attaches to the new instance.
@@ -278,7 +277,7 @@ Public Class Registro
         Dim yPos As Single = 0
         Dim wSoma As Single = 0
         Dim nDiv As Integer = 0
-        Dim nMul As Integer = 0
+        Dim posicaoY As Integer = 0
         Dim nLeftMargin As Single = e.MarginBounds.Left + 10
         Dim nTopMargin As Single = e.MarginBounds.Top + 10
         Dim nRightMargin As Single = e.MarginBounds.Right - 20
@@ -296,9 +295,9 @@ Public Class Registro
         FonteTexto = New Font("Tahoma", 8)
 
         nDiv = 10
-        ' nMul is the running y position. It starts at 120, the header adds 10, and each listed
+        ' posicaoY is the running y position. It starts at 120, the header adds 10, and each listed
         ' row adds 20. With 3 stake rows it reaches 190, so the unit header sits at 220.
-        nMul = 120
+        posicaoY = 120
 
         e.Graphics.DrawString("Atividades e Eventos do Mês ( " & Format(dtpData.Value, "MMMM") & " )", FonteCabeca2, Brushes.Black, nLeftMargin + 200, 40, New StringFormat())
         e.Graphics.DrawString(Form1.lblNumero.Text, FonteTexto, Brushes.Black, nLeftMargin + 600, 40, New StringFormat())
@@ -307,8 +306,8 @@ Public Class Registro
 
         wdados = 0
 
-        e.Graphics.DrawString("Eventos/Atividades da Estaca", FonteCabeca2, Brushes.Blue, nLeftMargin + 10, nMul, New StringFormat())
-        nMul = nMul + 10
+        e.Graphics.DrawString("Eventos/Atividades da Estaca", FonteCabeca2, Brushes.Blue, nLeftMargin + 10, posicaoY, New StringFormat())
+        posicaoY = posicaoY + 10
 
         ' Rows are read from the grid, not the table, so the print order follows the grid's
         ' current sort.
@@ -316,7 +315,7 @@ Public Class Registro
 
             ' Only rows of the chosen month and year are printed.
             If Month(dtpData.Value) = Month(dgvRegistro.Rows(wdados).Cells(0).Value) And Year(dtpData.Value) = Year(dgvRegistro.Rows(wdados).Cells(0).Value) Then
-                nMul = nMul + 20  'imprimi os itens
+                posicaoY = posicaoY + 20  'imprimi os itens
                 wCabeca = Format(CDate(dgvRegistro.Rows(wdados).Cells(0).Value), "dd") & "/" & Format(CDate(dgvRegistro.Rows(wdados).Cells(0).Value), "MM")
                 wData = dgvRegistro.Rows(wdados).Cells(1).Value
                 Dim wDado, wDado1 As String
@@ -328,26 +327,26 @@ Public Class Registro
                 If wDado1.Length > 65 Then
                     wDado1 = wDado1.Substring(0, 65)
                 End If
-                e.Graphics.DrawString(wCabeca, FonteTexto, Brushes.Black, nLeftMargin + 10, nMul, New StringFormat())
-                e.Graphics.DrawString(wData, FonteTexto, Brushes.Black, nLeftMargin + 50, nMul, New StringFormat())
-                e.Graphics.DrawString(wDado, FonteTexto, Brushes.Black, nLeftMargin + 90, nMul, New StringFormat())
-                e.Graphics.DrawString(wDado1, FonteTexto, Brushes.Black, nLeftMargin + 210, nMul, New StringFormat())
+                e.Graphics.DrawString(wCabeca, FonteTexto, Brushes.Black, nLeftMargin + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wData, FonteTexto, Brushes.Black, nLeftMargin + 50, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wDado, FonteTexto, Brushes.Black, nLeftMargin + 90, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wDado1, FonteTexto, Brushes.Black, nLeftMargin + 210, posicaoY, New StringFormat())
             End If
 
             wdados = wdados + 1
 
         End While
 
-        nMul = nMul + 30
-        e.Graphics.DrawString("Eventos/Atividades da Ala", FonteCabeca2, Brushes.Black, nLeftMargin + 10, nMul, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Eventos/Atividades da Ala", FonteCabeca2, Brushes.Black, nLeftMargin + 10, posicaoY, New StringFormat())
         wdados = 0
-        nMul = nMul + 10
+        posicaoY = posicaoY + 10
 
         ' When dgvRegAla is unbound, RowCount is 0, so only the heading prints.
         While wdados <= dgvRegAla.RowCount - 1
 
             If Month(dtpData.Value) = Month(dgvRegAla.Rows(wdados).Cells(0).Value) And Year(dtpData.Value) = Year(dgvRegAla.Rows(wdados).Cells(0).Value) Then
-                nMul = nMul + 20  'imprimi os itens
+                posicaoY = posicaoY + 20  'imprimi os itens
                 wCabeca = Format(CDate(dgvRegAla.Rows(wdados).Cells(0).Value), "dd") & "/" & Format(CDate(dgvRegAla.Rows(wdados).Cells(0).Value), "MM")
                 wData = dgvRegAla.Rows(wdados).Cells(1).Value
                 Dim wDado, wDado1 As String
@@ -356,10 +355,10 @@ Public Class Registro
                 If wDado1.Length > 65 Then
                     wDado1 = wDado1.Substring(0, 65)
                 End If
-                e.Graphics.DrawString(wCabeca, FonteTexto, Brushes.Black, nLeftMargin + 10, nMul, New StringFormat())
-                e.Graphics.DrawString(wData, FonteTexto, Brushes.Black, nLeftMargin + 50, nMul, New StringFormat())
-                e.Graphics.DrawString(wDado, FonteTexto, Brushes.Black, nLeftMargin + 90, nMul, New StringFormat())
-                e.Graphics.DrawString(wDado1, FonteTexto, Brushes.Black, nLeftMargin + 210, nMul, New StringFormat())
+                e.Graphics.DrawString(wCabeca, FonteTexto, Brushes.Black, nLeftMargin + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wData, FonteTexto, Brushes.Black, nLeftMargin + 50, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wDado, FonteTexto, Brushes.Black, nLeftMargin + 90, posicaoY, New StringFormat())
+                e.Graphics.DrawString(wDado1, FonteTexto, Brushes.Black, nLeftMargin + 210, posicaoY, New StringFormat())
             End If
 
             wdados = wdados + 1
