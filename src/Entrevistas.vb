@@ -154,7 +154,6 @@ Public Class Entrevistas
 
     Private Sub dgvRegistro_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvRegistro.DoubleClick
         Dim varMsg As Integer
-        Dim strMsg As String
         If dgvRegistro.RowCount > 0 Then
 
             ' Cells(5) is "St". Only the exact text "Ok" blocks deletion, and new rows are saved
@@ -162,11 +161,8 @@ Public Class Entrevistas
             If CStr(dgvRegistro.CurrentRow.Cells(5).Value) <> "Ok" Then
                 Try
                     'Prepara evento 
-                    strMsg = (MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegistro.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo))
-                    ' MessageBox.Show returns a DialogResult, which reaches the String as its
-                    ' number, so CInt gives 6 for Yes and 7 for No.
-                    varMsg = CInt(strMsg)
-                    If varMsg = 6 Then
+                    varMsg = MessageBox.Show("Deseja excluir o registro? " & CStr(dgvRegistro.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo)
+                    If varMsg = DialogResult.Yes Then
                         'Exclui o Registro do Grid!!!
                         CType(dgvRegistro.CurrentRow.DataBoundItem, DataRowView).Delete()
 
