@@ -33,11 +33,10 @@ Public Class FormDesp
         ' groups thousands) before CDec and FormatCurrency read it with the current culture.
         If InStr(txtValor.Text, ",") = 0 Then txtValor.Text = Replace(txtValor.Text, ".", ",")
         If Not IsNumeric(txtValor.Text) Then MsgBox("Valor inválido!") : Exit Sub
-        ' The DialogResult is turned into its number through CStr. 6 is DialogResult.Yes.
-        Dim wResposta As Integer = CStr(MessageBox.Show("Confirma Impressão do Formulário? ", "Formulário de Despesas", MessageBoxButtons.YesNo))
+        Dim wResposta As Integer = MessageBox.Show("Confirma Impressão do Formulário? ", "Formulário de Despesas", MessageBoxButtons.YesNo)
         ' Both branches open page setup and then the preview. The answer only changes whether the
         ' preview gets its document before or after page setup.
-        If wResposta = 6 Then
+        If wResposta = DialogResult.Yes Then
             ''Evento de impressão 
             m_PrintDocument = New PrintDocument()
             PrintPreviewDialog1.Text = "Vizualizando Impressão"
@@ -76,31 +75,30 @@ Public Class FormDesp
         Dim objFonttitulo As Font, objFontGrande As Font
         Dim linecount As Integer
         Dim npos As Int32
-        Dim wvalor As String
 
         '' Padrão para Impressão
         Dim nMargem As Single = 0
         Dim pMargem As Single = 0
-        Dim direi As Single, largura As Single
+        Dim esquerda As Single, direita As Single
         Dim topo As Single
         Dim inferior As Single
 
         linecount = 0
         npos = 0
-        direi = e.MarginBounds.Left
+        esquerda = e.MarginBounds.Left
 
         topo = e.MarginBounds.Top + 100
 
         ' The frames and rules run from the fixed left edge 20 to 10 units inside the right
         ' margin. A margin changed in page setup therefore moves only this right edge.
-        largura = e.MarginBounds.Right - 10
+        direita = e.MarginBounds.Right - 10
         inferior = e.MarginBounds.Bottom
 
         '' usada em alguns rabiscos
         Dim caneta As New System.Drawing.Pen(System.Drawing.Color.Black, 1)
         '' Margem usada na impressão
 
-        direi = 20
+        esquerda = 20
         objFont = New Font("Tahoma", 9, FontStyle.Bold)
         objFonttitulo = New Font("Tahoma", 15, FontStyle.Bold)
         objFontGrande = New Font("Tahoma", 12, FontStyle.Bold)
@@ -109,134 +107,131 @@ Public Class FormDesp
         linecount = 0
 
         npos = 0
-        wvalor = ""
         ' Cabeçalho do Relatório 
-        e.Graphics.DrawString("Formulário de Requisição de Pagamento", objFontGrande, Brushes.Black, direi + 240, 25.0, New StringFormat())
-        e.Graphics.DrawString("Anexe todas as Notas Fiscais e comprovantes originais a este formulário", objFont, Brushes.Black, direi + 160, 55.0, New StringFormat())
-        e.Graphics.DrawString(cmbAlaEstaca.Text, objFont, Brushes.Black, direi + 10, 85.0, New StringFormat())
-        e.Graphics.DrawString(cmbOrganizacao.Text, objFont, Brushes.Black, direi + 220, 85.0, New StringFormat())
-        e.Graphics.DrawString("Esta requisição é para:", Fnormal, Brushes.Black, direi + 420, 85.0, New StringFormat())
+        e.Graphics.DrawString("Formulário de Requisição de Pagamento", objFontGrande, Brushes.Black, esquerda + 240, 25.0, New StringFormat())
+        e.Graphics.DrawString("Anexe todas as Notas Fiscais e comprovantes originais a este formulário", objFont, Brushes.Black, esquerda + 160, 55.0, New StringFormat())
+        e.Graphics.DrawString(cmbAlaEstaca.Text, objFont, Brushes.Black, esquerda + 10, 85.0, New StringFormat())
+        e.Graphics.DrawString(cmbOrganizacao.Text, objFont, Brushes.Black, esquerda + 220, 85.0, New StringFormat())
+        e.Graphics.DrawString("Esta requisição é para:", Fnormal, Brushes.Black, esquerda + 420, 85.0, New StringFormat())
         ''Tipo Adiantamento ou reembolso
         If RadioButton1.Checked = True Then
 
-            e.Graphics.DrawString("Adiantamento", objFont, Brushes.Black, direi + 560, 85.0, New StringFormat())
-            ' The icon sits at absolute x 700, not relative to direi. The second copy draws it at
+            e.Graphics.DrawString("Adiantamento", objFont, Brushes.Black, esquerda + 560, 85.0, New StringFormat())
+            ' The icon sits at absolute x 700, not relative to esquerda. The second copy draws it at
             ' y 510.
             e.Graphics.DrawImage(My.Resources.numbers_black_icon, 700, 20, 60, 50)
         Else
-            e.Graphics.DrawString("Reembolso de despesas", objFont, Brushes.Black, direi + 560, 85.0, New StringFormat())
+            e.Graphics.DrawString("Reembolso de despesas", objFont, Brushes.Black, esquerda + 560, 85.0, New StringFormat())
             e.Graphics.DrawImage(My.Resources.Atender, 700, 20, 60, 50)
         End If
 
         ' Reads the labels of the Form1 default instance, so the page shows whatever text they
         ' hold at print time.
-        e.Graphics.DrawString(Form1.lblNumero.Text, Fnormal, Brushes.Brown, direi + 10, 35.0, New StringFormat())
-        e.Graphics.DrawString(Form1.lblUnidade.Text, Fnormal, Brushes.Brown, direi + 10, 55.0, New StringFormat())
+        e.Graphics.DrawString(Form1.lblNumero.Text, Fnormal, Brushes.Brown, esquerda + 10, 35.0, New StringFormat())
+        e.Graphics.DrawString(Form1.lblUnidade.Text, Fnormal, Brushes.Brown, esquerda + 10, 55.0, New StringFormat())
         ''Data
-        e.Graphics.DrawString("Data:", Fnormal, Brushes.Black, direi + 10, 115.0, New StringFormat())
-        e.Graphics.DrawString(dtpData.Text, objFont, Brushes.Black, direi + 50, 115.0, New StringFormat())
+        e.Graphics.DrawString("Data:", Fnormal, Brushes.Black, esquerda + 10, 115.0, New StringFormat())
+        e.Graphics.DrawString(dtpData.Text, objFont, Brushes.Black, esquerda + 50, 115.0, New StringFormat())
         ''Valor
-        e.Graphics.DrawString("Valor:", Fnormal, Brushes.Black, direi + 460, 115.0, New StringFormat())
+        e.Graphics.DrawString("Valor:", Fnormal, Brushes.Black, esquerda + 460, 115.0, New StringFormat())
         ' txtValor must hold a number by now. This line and the CDec below both convert the text
         ' with the current culture, so the figure and the words come from the same text.
-        e.Graphics.DrawString(FormatCurrency(txtValor.Text, 2), objFontGrande, Brushes.Black, direi + 510, 110.0, New StringFormat())
+        e.Graphics.DrawString(FormatCurrency(txtValor.Text, 2), objFontGrande, Brushes.Black, esquerda + 510, 110.0, New StringFormat())
 
         ' The text is drawn at a point with no layout rectangle, so it is not wrapped. Only its
         ' own line breaks start new lines, and a long line runs past the frame.
-        e.Graphics.DrawString(txtDescricao.Text, Fnormal, Brushes.Black, direi + 10, 210.0, New StringFormat())
-        wvalor = txtValor.Text
+        e.Graphics.DrawString(txtDescricao.Text, Fnormal, Brushes.Black, esquerda + 10, 210.0, New StringFormat())
 
         ' Gerar Valor por extenso
-        wValorExtenso = NumeroToExtenso(CDec(wvalor))
+        wValorExtenso = NumeroToExtenso(CDec(txtValor.Text))
 
-        e.Graphics.DrawString(wValorExtenso, objFont, Brushes.Black, direi + 10, 175.0, New StringFormat())
+        e.Graphics.DrawString(wValorExtenso, objFont, Brushes.Black, esquerda + 10, 175.0, New StringFormat())
 
         ' The frame spans y 160 to 270, around the amount in words at 175 and the description at
         ' 210.
-        e.Graphics.DrawLine(caneta, direi, 160, largura, 160)
-        e.Graphics.DrawLine(caneta, direi, 270, largura, 270)
+        e.Graphics.DrawLine(caneta, esquerda, 160, direita, 160)
+        e.Graphics.DrawLine(caneta, esquerda, 270, direita, 270)
 
-        e.Graphics.DrawLine(caneta, direi, 160, direi, 270)
-        e.Graphics.DrawLine(caneta, largura, 160, largura, 270)
+        e.Graphics.DrawLine(caneta, esquerda, 160, esquerda, 270)
+        e.Graphics.DrawLine(caneta, direita, 160, direita, 270)
 
-        e.Graphics.DrawString("______________________       ______________________      ___________________________", objFont, Brushes.Black, direi + 10, 290.0, New StringFormat())
-        e.Graphics.DrawString("Solicitante                                     Secretário Financeiro                   Membro do Bispado/Presidência", objFont, Brushes.Black, direi + 10, 310.0, New StringFormat())
-        e.Graphics.DrawString("Aprovado pelo Bispo/Presidente em ___/___/___.       Visto do Bispo/Presidente:___________________________", objFont, Brushes.Black, direi + 10, 350.0, New StringFormat())
-        e.Graphics.DrawString("* * Reembolso não poderá ser feito sem devida documentação comprobatória * *".ToUpper, objFont, Brushes.Black, direi + 10, 390.0, New StringFormat())
+        e.Graphics.DrawString("______________________       ______________________      ___________________________", objFont, Brushes.Black, esquerda + 10, 290.0, New StringFormat())
+        e.Graphics.DrawString("Solicitante                                     Secretário Financeiro                   Membro do Bispado/Presidência", objFont, Brushes.Black, esquerda + 10, 310.0, New StringFormat())
+        e.Graphics.DrawString("Aprovado pelo Bispo/Presidente em ___/___/___.       Visto do Bispo/Presidente:___________________________", objFont, Brushes.Black, esquerda + 10, 350.0, New StringFormat())
+        e.Graphics.DrawString("* * Reembolso não poderá ser feito sem devida documentação comprobatória * *".ToUpper, objFont, Brushes.Black, esquerda + 10, 390.0, New StringFormat())
         ' The three bank lines print only when the requester's name has more than 5 characters. A
         ' name of 5 or fewer omits the whole block.
         If txtSolicitante.Text.Length > 5 Then
-            e.Graphics.DrawString("Dados Bancários do Solicitante... " & txtSolicitante.Text, Fnormal, Brushes.Black, direi + 10, 410.0, New StringFormat())
-            e.Graphics.DrawString("CPF ou CNPJ: [" & txtcpf_cnpj.Text & "] Banco: [" & txtBanco.Text & "] Num. do Banco: " & txtNBanco.Text, Fnormal, Brushes.Black, direi + 10, 430.0, New StringFormat())
-            e.Graphics.DrawString("Agencia: [" & txtAgencia.Text & "] Número da Conta: [" & txtNCta.Text & "] Tipo Conta: " & cmbTCta.Text, Fnormal, Brushes.Black, direi + 10, 450.0, New StringFormat())
+            e.Graphics.DrawString("Dados Bancários do Solicitante... " & txtSolicitante.Text, Fnormal, Brushes.Black, esquerda + 10, 410.0, New StringFormat())
+            e.Graphics.DrawString("CPF ou CNPJ: [" & txtcpf_cnpj.Text & "] Banco: [" & txtBanco.Text & "] Num. do Banco: " & txtNBanco.Text, Fnormal, Brushes.Black, esquerda + 10, 430.0, New StringFormat())
+            e.Graphics.DrawString("Agencia: [" & txtAgencia.Text & "] Número da Conta: [" & txtNCta.Text & "] Tipo Conta: " & cmbTCta.Text, Fnormal, Brushes.Black, esquerda + 10, 450.0, New StringFormat())
         End If
 
         ''=========================================================
 
-        e.Graphics.DrawLine(caneta, direi, 500, largura, 500)
+        e.Graphics.DrawLine(caneta, esquerda, 500, direita, 500)
 
         ' Cabeçalho do Relatório 
-        e.Graphics.DrawString("Formulário de Requisição de Pagamento", objFontGrande, Brushes.Black, direi + 240, 515.0, New StringFormat())
+        e.Graphics.DrawString("Formulário de Requisição de Pagamento", objFontGrande, Brushes.Black, esquerda + 240, 515.0, New StringFormat())
         ' The second copy starts here. Keep its offsets 490 units below the first copy when moving
         ' anything.
-        e.Graphics.DrawString("Anexe todas as Notas Fiscais e comprovantes originais a este formulário", objFont, Brushes.Black, direi + 160, 545.0, New StringFormat())
-        e.Graphics.DrawString(cmbAlaEstaca.Text, objFont, Brushes.Black, direi + 10, 575.0, New StringFormat())
-        e.Graphics.DrawString(cmbOrganizacao.Text, objFont, Brushes.Black, direi + 220, 575.0, New StringFormat())
-        e.Graphics.DrawString("Esta requisição é para:", Fnormal, Brushes.Black, direi + 420, 575.0, New StringFormat())
+        e.Graphics.DrawString("Anexe todas as Notas Fiscais e comprovantes originais a este formulário", objFont, Brushes.Black, esquerda + 160, 545.0, New StringFormat())
+        e.Graphics.DrawString(cmbAlaEstaca.Text, objFont, Brushes.Black, esquerda + 10, 575.0, New StringFormat())
+        e.Graphics.DrawString(cmbOrganizacao.Text, objFont, Brushes.Black, esquerda + 220, 575.0, New StringFormat())
+        e.Graphics.DrawString("Esta requisição é para:", Fnormal, Brushes.Black, esquerda + 420, 575.0, New StringFormat())
         ''Tipo Adiantamento ou reembolso
         If RadioButton1.Checked = True Then
 
-            e.Graphics.DrawString("Adiantamento", objFont, Brushes.Black, direi + 560, 575.0, New StringFormat())
+            e.Graphics.DrawString("Adiantamento", objFont, Brushes.Black, esquerda + 560, 575.0, New StringFormat())
             e.Graphics.DrawImage(My.Resources.numbers_black_icon, 700, 510, 60, 50)
         Else
-            e.Graphics.DrawString("Reembolso de despesas", objFont, Brushes.Black, direi + 560, 575.0, New StringFormat())
+            e.Graphics.DrawString("Reembolso de despesas", objFont, Brushes.Black, esquerda + 560, 575.0, New StringFormat())
             e.Graphics.DrawImage(My.Resources.Atender, 700, 510, 60, 50)
         End If
 
-        e.Graphics.DrawString(Form1.lblNumero.Text, Fnormal, Brushes.Brown, direi + 10, 525.0, New StringFormat())
-        e.Graphics.DrawString(Form1.lblUnidade.Text, Fnormal, Brushes.Brown, direi + 10, 545.0, New StringFormat())
+        e.Graphics.DrawString(Form1.lblNumero.Text, Fnormal, Brushes.Brown, esquerda + 10, 525.0, New StringFormat())
+        e.Graphics.DrawString(Form1.lblUnidade.Text, Fnormal, Brushes.Brown, esquerda + 10, 545.0, New StringFormat())
         ''Data
-        e.Graphics.DrawString("Data:", Fnormal, Brushes.Black, direi + 10, 605.0, New StringFormat())
-        e.Graphics.DrawString(dtpData.Text, objFont, Brushes.Black, direi + 50, 605.0, New StringFormat())
+        e.Graphics.DrawString("Data:", Fnormal, Brushes.Black, esquerda + 10, 605.0, New StringFormat())
+        e.Graphics.DrawString(dtpData.Text, objFont, Brushes.Black, esquerda + 50, 605.0, New StringFormat())
         ''Valor
-        e.Graphics.DrawString("Valor:", Fnormal, Brushes.Black, direi + 460, 605.0, New StringFormat())
-        e.Graphics.DrawString(FormatCurrency(txtValor.Text, 2), objFontGrande, Brushes.Black, direi + 510, 600.0, New StringFormat())
-        e.Graphics.DrawString(txtDescricao.Text, Fnormal, Brushes.Black, direi + 10, 700.0, New StringFormat())
-        wvalor = txtValor.Text
+        e.Graphics.DrawString("Valor:", Fnormal, Brushes.Black, esquerda + 460, 605.0, New StringFormat())
+        e.Graphics.DrawString(FormatCurrency(txtValor.Text, 2), objFontGrande, Brushes.Black, esquerda + 510, 600.0, New StringFormat())
+        e.Graphics.DrawString(txtDescricao.Text, Fnormal, Brushes.Black, esquerda + 10, 700.0, New StringFormat())
 
         '' Gerar Valor por extenso
-        wValorExtenso = NumeroToExtenso(CDec(wvalor))
+        wValorExtenso = NumeroToExtenso(CDec(txtValor.Text))
 
-        e.Graphics.DrawString(wValorExtenso, objFont, Brushes.Black, direi + 10, 665.0, New StringFormat())
-        e.Graphics.DrawLine(caneta, direi, 650, largura, 650)
-        e.Graphics.DrawLine(caneta, direi, 760, largura, 760)
+        e.Graphics.DrawString(wValorExtenso, objFont, Brushes.Black, esquerda + 10, 665.0, New StringFormat())
+        e.Graphics.DrawLine(caneta, esquerda, 650, direita, 650)
+        e.Graphics.DrawLine(caneta, esquerda, 760, direita, 760)
 
-        e.Graphics.DrawLine(caneta, direi, 650, direi, 760)
-        e.Graphics.DrawLine(caneta, largura, 650, largura, 760)
+        e.Graphics.DrawLine(caneta, esquerda, 650, esquerda, 760)
+        e.Graphics.DrawLine(caneta, direita, 650, direita, 760)
 
-        e.Graphics.DrawString("______________________       ______________________      ___________________________", objFont, Brushes.Black, direi + 10, 780.0, New StringFormat())
-        e.Graphics.DrawString("Solicitante                                     Secretário Financeiro                   Membro do Bispado/Presidência", objFont, Brushes.Black, direi + 10, 800.0, New StringFormat())
-        e.Graphics.DrawString("Aprovado pelo Bispo/Presidente em ___/___/___.       Visto do Bispo/Presidente:___________________________", objFont, Brushes.Black, direi + 10, 840.0, New StringFormat())
-        e.Graphics.DrawString("* * Reembolso não poderá ser feito sem devida documentação comprobatória * *".ToUpper, objFont, Brushes.Black, direi + 10, 880.0, New StringFormat())
+        e.Graphics.DrawString("______________________       ______________________      ___________________________", objFont, Brushes.Black, esquerda + 10, 780.0, New StringFormat())
+        e.Graphics.DrawString("Solicitante                                     Secretário Financeiro                   Membro do Bispado/Presidência", objFont, Brushes.Black, esquerda + 10, 800.0, New StringFormat())
+        e.Graphics.DrawString("Aprovado pelo Bispo/Presidente em ___/___/___.       Visto do Bispo/Presidente:___________________________", objFont, Brushes.Black, esquerda + 10, 840.0, New StringFormat())
+        e.Graphics.DrawString("* * Reembolso não poderá ser feito sem devida documentação comprobatória * *".ToUpper, objFont, Brushes.Black, esquerda + 10, 880.0, New StringFormat())
         If txtSolicitante.Text.Length > 5 Then
-            e.Graphics.DrawString("Dados Bancários do Solicitante... " & txtSolicitante.Text, Fnormal, Brushes.Black, direi + 10, 900.0, New StringFormat())
-            e.Graphics.DrawString("CPF ou CNPJ: [" & txtcpf_cnpj.Text & "] Banco: [" & txtBanco.Text & "] Num. do Banco: " & txtNBanco.Text, Fnormal, Brushes.Black, direi + 10, 920.0, New StringFormat())
-            e.Graphics.DrawString("Agencia: [" & txtAgencia.Text & "] Número da Conta: [" & txtNCta.Text & "] Tipo Conta: " & cmbTCta.Text, Fnormal, Brushes.Black, direi + 10, 940.0, New StringFormat())
+            e.Graphics.DrawString("Dados Bancários do Solicitante... " & txtSolicitante.Text, Fnormal, Brushes.Black, esquerda + 10, 900.0, New StringFormat())
+            e.Graphics.DrawString("CPF ou CNPJ: [" & txtcpf_cnpj.Text & "] Banco: [" & txtBanco.Text & "] Num. do Banco: " & txtNBanco.Text, Fnormal, Brushes.Black, esquerda + 10, 920.0, New StringFormat())
+            e.Graphics.DrawString("Agencia: [" & txtAgencia.Text & "] Número da Conta: [" & txtNCta.Text & "] Tipo Conta: " & cmbTCta.Text, Fnormal, Brushes.Black, esquerda + 10, 940.0, New StringFormat())
         End If
 
         '' Novas informações sobre a Ajuda das Viuvas e Membros
-        e.Graphics.DrawLine(caneta, direi, 960, largura, 960)
+        e.Graphics.DrawLine(caneta, esquerda, 960, direita, 960)
 
         ' Cabeçalho das orientações
-        e.Graphics.DrawString("*  Os Lançamentos das despesas de Jejum devem ser lançadas sempre desta forma:", Fnormal, Brushes.Black, direi + 10, 970.0, New StringFormat())
+        e.Graphics.DrawString("*  Os Lançamentos das despesas de Jejum devem ser lançadas sempre desta forma:", Fnormal, Brushes.Black, esquerda + 10, 970.0, New StringFormat())
         '' Detalhes
-        e.Graphics.DrawString(" Item a ser ajudado (Agua/Luz/Aluguel, Etc) Mês (abr/2015) e o nome da Familia ou individuo.", Fnormal, Brushes.Black, direi + 10, 990.0, New StringFormat())
-        e.Graphics.DrawString("* O gasto com a ajuda de jejum, não deve ser depositada na conta bancária do próprio membro que está sendo beneficiado.", Fnormal, Brushes.Black, direi + 10, 1010.0, New StringFormat())
+        e.Graphics.DrawString(" Item a ser ajudado (Agua/Luz/Aluguel, Etc) Mês (abr/2015) e o nome da Familia ou individuo.", Fnormal, Brushes.Black, esquerda + 10, 990.0, New StringFormat())
+        e.Graphics.DrawString("* O gasto com a ajuda de jejum, não deve ser depositada na conta bancária do próprio membro que está sendo beneficiado.", Fnormal, Brushes.Black, esquerda + 10, 1010.0, New StringFormat())
 
-        e.Graphics.DrawString("Ver Manual de Instruções volume 1 página 51 item 5.2.3;", Fnormal, Brushes.Black, direi + 10, 1030.0, New StringFormat())
-        e.Graphics.DrawString("* Fornecer Mercadorias em vez de dinheiro e os depósitos devem ser feitos diretamente na conta dos fornecedores/prestadores.;", Fnormal, Brushes.Black, direi + 10, 1050.0, New StringFormat())
-        e.Graphics.DrawString("* Os pagamentos de ajuda de jejum feitos diretamente na conta bancária do Bispo/Presidente do Ramo,  devem ser evitados,", Fnormal, Brushes.Black, direi + 10, 1070.0, New StringFormat())
-        e.Graphics.DrawString("uma vez que esse tipo de despesa pode ser pago diretamente na conta de fornecedores e prestadores de serviços.", Fnormal, Brushes.Black, direi + 10, 1090.0, New StringFormat())
+        e.Graphics.DrawString("Ver Manual de Instruções volume 1 página 51 item 5.2.3;", Fnormal, Brushes.Black, esquerda + 10, 1030.0, New StringFormat())
+        e.Graphics.DrawString("* Fornecer Mercadorias em vez de dinheiro e os depósitos devem ser feitos diretamente na conta dos fornecedores/prestadores.;", Fnormal, Brushes.Black, esquerda + 10, 1050.0, New StringFormat())
+        e.Graphics.DrawString("* Os pagamentos de ajuda de jejum feitos diretamente na conta bancária do Bispo/Presidente do Ramo,  devem ser evitados,", Fnormal, Brushes.Black, esquerda + 10, 1070.0, New StringFormat())
+        e.Graphics.DrawString("uma vez que esse tipo de despesa pode ser pago diretamente na conta de fornecedores e prestadores de serviços.", Fnormal, Brushes.Black, esquerda + 10, 1090.0, New StringFormat())
 
         linecount += CInt(Fnormal.GetHeight(e.Graphics))
         linecount += 1
