@@ -55,15 +55,14 @@ Public Class ABatis
     End Sub
 
     Private Sub btnImpre_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImpre.Click
-        Dim resposta As String
+        Dim resposta As DialogResult
         ' wdados is shared with the filtering loops, and PrintPage also resets it before use.
         wdados = 0
         paginaAtual = 1
         resposta = MessageBox.Show("Deseja Realmente Imprimir? ", "Ata Batismal", System.Windows.Forms.MessageBoxButtons.YesNo)
 
-        ' 6 is the value of DialogResult.Yes. Answering No still runs page setup, then opens the
-        ' preview instead of printing.
-        If resposta = 6 Then
+        ' Answering No still runs page setup, then opens the preview instead of printing.
+        If resposta = DialogResult.Yes Then
             ' Assigning to a WithEvents field moves the PrintPage handler to the new document.
             ' Each click gets a fresh document with the handler attached.
             m_PrintDocument = New Printing.PrintDocument
@@ -435,7 +434,7 @@ Public Class ABatis
     ''' Rows removed by the earlier window are gone from the table. So a new date rebuilds the table
     ''' from the files before filtering again.
     ''' </summary>
-    Private Sub dtpData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
+    Private Sub dtpData_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         'Atribui Colunas
