@@ -6,7 +6,7 @@ Partial Public Class Agenda
     ''' Runs on every change to the end date. It rebuilds all five tables from disk and then trims
     ''' them to the chosen range, so earlier removals do not carry over.
     ''' </summary>
-    Private Sub dtpFim_TextChanged(sender As Object, e As EventArgs) Handles dtpFim.ValueChanged
+    Private Sub dtpFim_ValueChanged(sender As Object, e As EventArgs) Handles dtpFim.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")

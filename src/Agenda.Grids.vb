@@ -15,7 +15,6 @@ Partial Public Class Agenda
     Sub CarregaGrid()
         '''Estabelecer o padrao da grid
         Try
-            Dim ua As Color
             ' Only every second row gets the silver back color; the other rows keep the default
             ' style.
             dgvAnuncios.AlternatingRowsDefaultCellStyle.BackColor = Color.Silver
@@ -54,7 +53,6 @@ Partial Public Class Agenda
     Sub CarregaGrid2()
         '''Estabelecer o padrao da grid
         Try
-            Dim ua As Color
             dgvOrdena.AlternatingRowsDefaultCellStyle.BackColor = Color.Silver
             Me.dgvOrdena.Columns("Data").Width = 80
             Me.dgvOrdena.Columns("Nome").Width = 210
@@ -83,7 +81,6 @@ Partial Public Class Agenda
     Sub CarregaGrid3()
         '''Estabelecer o padrao da grid
         Try
-            Dim ua As Color
             dgvApoio.AlternatingRowsDefaultCellStyle.BackColor = Color.Silver
             Me.dgvApoio.Columns("Data").Width = 80
             Me.dgvApoio.Columns("Tipo").Width = 100
@@ -112,7 +109,6 @@ Partial Public Class Agenda
     Sub CarregaGrid6()
         '''Estabelecer o padrao da grid
         Try
-            Dim ua As Color
             dgvOrdenaG.AlternatingRowsDefaultCellStyle.BackColor = Color.Silver
             Me.dgvOrdenaG.Columns("Data").Width = 80
             Me.dgvOrdenaG.Columns("Nome").Width = 160
@@ -140,7 +136,6 @@ Partial Public Class Agenda
     Sub CarregaGrid7()
         '''Estabelecer o padrao da grid
         Try
-            Dim ua As Color
             dgvApoioG.AlternatingRowsDefaultCellStyle.BackColor = Color.Silver
             Me.dgvApoioG.Columns("Data").Width = 80
             Me.dgvApoioG.Columns("Tipo").Width = 100

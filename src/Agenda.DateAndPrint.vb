@@ -9,11 +9,11 @@ Partial Public Class Agenda
     ''' This runs on every change to the date text. All five tables are rebuilt from disk each time,
     ''' so rows removed by an earlier date are loaded again.
     ''' </summary>
-    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
+    Private Sub dtpData_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
         ' The window runs from the day before the chosen date to 22 days after it. For example, 10
         ' March gives 9 March to 1 April. Both ends are inclusive in the filters below.
         dtpInicio.Value = dtpData.Value.AddDays(-1)
-        dtpFim.Value = dtpData.Value.AddDays(23 - 1)
+        dtpFim.Value = dtpData.Value.AddDays(22)
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -227,13 +227,13 @@ Partial Public Class Agenda
         wdados = 0
         paginaAtual = 1
 
-        Dim conf As String
+        Dim conf As DialogResult
 
 
         ' "No" shows a preview instead of cancelling. Only "Yes" sends the document straight to
         ' the printer.
         conf = MessageBox.Show("Deseja Realmente Imprimir? ", "Ata de Reunião", MessageBoxButtons.YesNo)
-        If conf = vbYes Then
+        If conf = DialogResult.Yes Then
             ' A new document is created on each run. WithEvents moves its handlers to this new
             ' instance.
             m_PrintDocument = New System.Drawing.Printing.PrintDocument()

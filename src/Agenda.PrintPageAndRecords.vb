@@ -248,12 +248,12 @@ Partial Public Class Agenda
         ' The closing hymn, prayer and postlude use fixed y values of 1010, 1040 and 1070, not
         ' cont. They always sit at the foot of the page however long the body is. The cont
         ' increments here do not move them.
-        e.Graphics.DrawString("Hino de Encerramento: " + txtUHino.Text, TextFont1, Brushes.Black, PrintLeft + 10, 980 + 30, New StringFormat)
+        e.Graphics.DrawString("Hino de Encerramento: " + txtUHino.Text, TextFont1, Brushes.Black, PrintLeft + 10, 1010, New StringFormat)
         cont = cont + 30
-        e.Graphics.DrawString("Oração de Encerramento: " + txtOFinal.Text, TextFont1, Brushes.Black, PrintLeft + 10, 1010 + 30, New StringFormat)
+        e.Graphics.DrawString("Oração de Encerramento: " + txtOFinal.Text, TextFont1, Brushes.Black, PrintLeft + 10, 1040, New StringFormat)
         If RB1.Checked = False Then
             cont = cont + 30
-            e.Graphics.DrawString("Pósludio: " + txtPosludio.Text, TextFont4, Brushes.Black, PrintLeft + 10, 1040 + 30, New StringFormat)
+            e.Graphics.DrawString("Pósludio: " + txtPosludio.Text, TextFont4, Brushes.Black, PrintLeft + 10, 1070, New StringFormat)
         End If
         LineCount = ((e.MarginBounds.Height / TextFont4.GetHeight(e.Graphics)) - 10)
 
@@ -283,22 +283,22 @@ Partial Public Class Agenda
     Private Sub btnApoios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApoios.Click
 
         If txtChamado.Text.Length > 2 Then
-            Dim ddr As DataRow = DTApoioG.NewRow
+            Dim linhaG As DataRow = DTApoioG.NewRow
             ' The date comes from dtpDtApoio, not the meeting date. It is stored as dd/MM/yyyy
             ' text and read back with CDate under the current culture, so that culture must parse
             ' day first.
-            ddr("data") = Format(CDate(dtpDtApoio.Text), "dd/MM/yyyy")
-            ddr("tipo") = cmbApoio.Text
-            ddr("nome") = txtMembApoio.Text
-            ddr("chamado") = txtChamado.Text
-            DTApoioG.Rows.Add(ddr)
+            linhaG("data") = Format(CDate(dtpDtApoio.Text), "dd/MM/yyyy")
+            linhaG("tipo") = cmbApoio.Text
+            linhaG("nome") = txtMembApoio.Text
+            linhaG("chamado") = txtChamado.Text
+            DTApoioG.Rows.Add(linhaG)
             dgvApoioG.Refresh()
-            Dim dada As DataRow = DTApoio.NewRow
-            dada("data") = Format(CDate(dtpDtApoio.Text), "dd/MM/yyyy")
-            dada("tipo") = cmbApoio.Text
-            dada("nome") = txtMembApoio.Text
-            dada("chamado") = txtChamado.Text
-            DTApoio.Rows.Add(dada)
+            Dim linha As DataRow = DTApoio.NewRow
+            linha("data") = Format(CDate(dtpDtApoio.Text), "dd/MM/yyyy")
+            linha("tipo") = cmbApoio.Text
+            linha("nome") = txtMembApoio.Text
+            linha("chamado") = txtChamado.Text
+            DTApoio.Rows.Add(linha)
             dgvApoio.Refresh()
 
         Else
@@ -344,19 +344,19 @@ Partial Public Class Agenda
     ''' </summary>
     Private Sub btnConfOrde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfOrde.Click
         If txtMembro.Text.Length > 2 Then
-            Dim ddr As DataRow = DTOrdenaG.NewRow
-            ddr("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            ddr("ordenanca") = cmbOrdena.Text
-            ddr("nome") = txtMembro.Text
-            ddr("por") = ""
-            DTOrdenaG.Rows.Add(ddr)
+            Dim linhaG As DataRow = DTOrdenaG.NewRow
+            linhaG("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linhaG("ordenanca") = cmbOrdena.Text
+            linhaG("nome") = txtMembro.Text
+            linhaG("por") = ""
+            DTOrdenaG.Rows.Add(linhaG)
             dgvOrdenaG.Refresh()
-            Dim dada As DataRow = DTOrdena.NewRow
-            dada("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            dada("ordenanca") = cmbOrdena.Text
-            dada("nome") = txtMembro.Text
-            dada("por") = ""
-            DTOrdena.Rows.Add(dada)
+            Dim linha As DataRow = DTOrdena.NewRow
+            linha("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linha("ordenanca") = cmbOrdena.Text
+            linha("nome") = txtMembro.Text
+            linha("por") = ""
+            DTOrdena.Rows.Add(linha)
             dgvOrdena.Refresh()
 
         Else
@@ -374,11 +374,10 @@ Partial Public Class Agenda
 
 
         Try
-            ' MessageBox.Show returns a DialogResult, and 6 is DialogResult.Yes. With no current
-            ' row, CurrentRow is Nothing, the access throws, and the catch reports that there is
-            ' nothing to delete.
-            a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvOrdenaG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
-            If a = 6.0 Then
+            ' With no current row, CurrentRow is Nothing, the access throws, and the catch reports
+            ' that there is nothing to delete.
+            a = MessageBox.Show("Deseja excluir o registro? " & dgvOrdenaG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
+            If a = DialogResult.Yes Then
                 CType(dgvOrdenaG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The file is rewritten only when the user confirms, so a declined prompt leaves
@@ -398,8 +397,8 @@ Partial Public Class Agenda
 
 
         Try
-            a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvApoioG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
-            If a = 6.0 Then
+            a = MessageBox.Show("Deseja excluir o registro? " & dgvApoioG.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
+            If a = DialogResult.Yes Then
                 CType(dgvApoioG.CurrentRow.DataBoundItem, DataRowView).Delete()
                 MessageBox.Show("Registro excluído com sucesso", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Same confirm-then-save rule as for ordinances, applied to apoio.xml.
@@ -418,8 +417,8 @@ Partial Public Class Agenda
     Private Sub dgvAnuncios_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvAnuncios.DoubleClick
         Dim a As Integer
         Try
-            a = CStr(MessageBox.Show("Deseja excluir o registro? " & dgvAnuncios.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo))
-            If a = 6.0 Then
+            a = MessageBox.Show("Deseja excluir o registro? " & dgvAnuncios.CurrentRow.Cells(0).Value, "Excluir Registro", MessageBoxButtons.YesNo)
+            If a = DialogResult.Yes Then
                 CType(dgvAnuncios.CurrentRow.DataBoundItem, DataRowView).Delete()
                 ' The current meeting date is used as the caption of the confirmation box.
                 MessageBox.Show("Registro excluído com sucesso", Me.dtpData.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -10,7 +10,7 @@ Partial Public Class Agenda
     ''' Runs on every text change of the start picker and rebuilds every table from disk. Each date
     ''' change therefore filters the full files, not the rows left over from the previous range.
     ''' </summary>
-    Private Sub dtpInicio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicio.ValueChanged
+    Private Sub dtpInicio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpInicio.ValueChanged
 
         DTAnuncios = New DataTable("Registro")
         DTAnuncios.Columns.Add("data")
@@ -280,12 +280,12 @@ Partial Public Class Agenda
         Dim Linha1 As Integer
         Dim caneta As Pen
 
-        Dim Tamanho_Arial10b As Font
-        Dim Tamanho_Arial16b As Font
-        Dim Tamanho_Arial11b As Font
-        Dim Tamanho_Tahoma9 As Font
+        Dim Tamanho_Tahoma9b As Font
+        Dim Tamanho_Tahoma16b As Font
+        Dim Tamanho_Tahoma10b As Font
+        Dim Tamanho_Tahoma7 As Font
         Dim Tamanho_Tahoma8 As Font
-        Dim lacou13 As Integer
+        Dim posicaoY As Integer
 
         Linha1 = 0
         count = 0
@@ -303,103 +303,101 @@ Partial Public Class Agenda
         ' right edge.
         Margem_Esquerda = 40
 
-        ' Despite the names, every font is Tahoma: Arial10b is 9 pt bold, Arial16b 16 pt bold,
-        ' Arial11b 10 pt bold, Tahoma9 7 pt.
-        Tamanho_Arial10b = New Font("Tahoma", 9, FontStyle.Bold)
-        Tamanho_Arial16b = New Font("Tahoma", 16, FontStyle.Bold)
-        Tamanho_Arial11b = New Font("Tahoma", 10, FontStyle.Bold)
-        Tamanho_Tahoma9 = New Font("Tahoma", 7)
+        Tamanho_Tahoma9b = New Font("Tahoma", 9, FontStyle.Bold)
+        Tamanho_Tahoma16b = New Font("Tahoma", 16, FontStyle.Bold)
+        Tamanho_Tahoma10b = New Font("Tahoma", 10, FontStyle.Bold)
+        Tamanho_Tahoma7 = New Font("Tahoma", 7)
         Tamanho_Tahoma8 = New Font("Tahoma", 8)
         '============================================================================================
-        Dim Reuniao, Anos, parte1, parte2 As String
-        Dim datapdf As String
+        Dim texto1, texto2, texto3, texto4 As String
+        Dim texto5 As String
         Linha1 = 10
-        ' lacou13 is the running y position and starts at the rule drawn at 110. RB1 moves the
+        ' posicaoY is the running y position and starts at the rule drawn at 110. RB1 moves the
         ' first heading down to 140; the other modes leave it at 110.
-        lacou13 = 110
+        posicaoY = 110
 
         If RB1.Checked = True Then
-            e.Graphics.DrawString("Agenda de Reunião ( " + txtTema.Text + " )", Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 200, 40, New StringFormat())
-            lacou13 = lacou13 + 30
+            e.Graphics.DrawString("Agenda de Reunião ( " + txtTema.Text + " )", Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 200, 40, New StringFormat())
+            posicaoY = posicaoY + 30
         ElseIf RB2.Checked = True Then
-            e.Graphics.DrawString("Agenda de Reunião de Treinamento ( " + txtTema.Text + " )", Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 140, 40, New StringFormat())
+            e.Graphics.DrawString("Agenda de Reunião de Treinamento ( " + txtTema.Text + " )", Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 140, 40, New StringFormat())
         Else
             ' With neither radio button checked, the title uses the large font and adds the
             ' session line.
-            e.Graphics.DrawString(txtTema.Text + " " + Form1.lblUnidade.Text, Tamanho_Arial16b, Brushes.Black, Margem_Esquerda + 140, 20, New StringFormat())
-            e.Graphics.DrawString(txtSessao.Text, Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 140, 50, New StringFormat())
+            e.Graphics.DrawString(txtTema.Text + " " + Form1.lblUnidade.Text, Tamanho_Tahoma16b, Brushes.Black, Margem_Esquerda + 140, 20, New StringFormat())
+            e.Graphics.DrawString(txtSessao.Text, Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 140, 50, New StringFormat())
         End If
-        e.Graphics.DrawString("Relação de Apoios e Desobrigações", Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 180, 80, New StringFormat())
+        e.Graphics.DrawString("Relação de Apoios e Desobrigações", Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 180, 80, New StringFormat())
         ' The meeting date lands at x 620 because the left edge is fixed at 40.
-        e.Graphics.DrawString(dtpData.Text, Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 580, 55, New StringFormat())
+        e.Graphics.DrawString(dtpData.Text, Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 580, 55, New StringFormat())
 
         e.Graphics.DrawLine(caneta, Margem_Esquerda, 110, Margem_Direita, 110)
         wdados = 0
-        e.Graphics.DrawString("ANÚNCIOS", Tamanho_Arial11b, Brushes.Blue, Margem_Esquerda + 10, lacou13, New StringFormat())
+        e.Graphics.DrawString("ANÚNCIOS", Tamanho_Tahoma10b, Brushes.Blue, Margem_Esquerda + 10, posicaoY, New StringFormat())
         ' Each row advances 20 before drawing. Columns land at x 50, 120, 170, 230 and 340.
         Do While wdados <= dgvAnuncios.RowCount - 1
-            lacou13 = lacou13 + 20
+            posicaoY = posicaoY + 20
             ' Convert.ToString gives "" for a DBNull cell, such as one from an element missing in
             ' the XML.
-            Reuniao = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(0).Value)
-            Anos = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(1).Value)
-            parte1 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(2).Value)
-            parte2 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(3).Value)
-            datapdf = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(4).Value)
+            texto1 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(0).Value)
+            texto2 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(1).Value)
+            texto3 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(2).Value)
+            texto4 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(3).Value)
+            texto5 = Convert.ToString(dgvAnuncios.Rows(wdados).Cells(4).Value)
             ' Event text past 65 characters is dropped; an 80-character event prints only its
             ' first 65.
-            If datapdf.Length > 65 Then
-                datapdf = datapdf.Substring(0, 65)
+            If texto5.Length > 65 Then
+                texto5 = texto5.Substring(0, 65)
             End If
 
-            e.Graphics.DrawString(Reuniao, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
-            e.Graphics.DrawString(Anos, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 80, lacou13, New StringFormat())
-            e.Graphics.DrawString(parte1, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 130, lacou13, New StringFormat())
-            e.Graphics.DrawString(parte2, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 190, lacou13, New StringFormat())
-            e.Graphics.DrawString(datapdf, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 300, lacou13, New StringFormat())
+            e.Graphics.DrawString(texto1, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
+            e.Graphics.DrawString(texto2, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 80, posicaoY, New StringFormat())
+            e.Graphics.DrawString(texto3, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 130, posicaoY, New StringFormat())
+            e.Graphics.DrawString(texto4, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 190, posicaoY, New StringFormat())
+            e.Graphics.DrawString(texto5, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 300, posicaoY, New StringFormat())
             wdados = wdados + 1
         Loop
 
-        lacou13 = lacou13 + 30
-        e.Graphics.DrawString("DESOBRIGAÇÕES", Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("DESOBRIGAÇÕES", Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
         wdados = 0
         Do While wdados <= dgvApoio.RowCount - 1
             ' Releases and sustainings both come from the date-filtered dgvApoio and are split by
             ' exact Tipo text. A Tipo other than "Desobrigação" or "Apoio" prints in neither
             ' section.
             If CStr(dgvApoio.Rows(wdados).Cells(1).Value) = "Desobrigação" Then
-                lacou13 = lacou13 + 20
-                Reuniao = dgvApoio.Rows(wdados).Cells(2).Value
-                Anos = dgvApoio.Rows(wdados).Cells(3).Value
+                posicaoY = posicaoY + 20
+                texto1 = dgvApoio.Rows(wdados).Cells(2).Value
+                texto2 = dgvApoio.Rows(wdados).Cells(3).Value
 
-                e.Graphics.DrawString(Reuniao, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
-                e.Graphics.DrawString(Anos, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 340, lacou13, New StringFormat())
+                e.Graphics.DrawString(texto1, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(texto2, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 340, posicaoY, New StringFormat())
             End If
             wdados = wdados + 1
         Loop
 
-        lacou13 = lacou13 + 30
-        e.Graphics.DrawString("APOIOS/AVANÇAMENTOS", Tamanho_Arial11b, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("APOIOS/AVANÇAMENTOS", Tamanho_Tahoma10b, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
         wdados = 0
         Do While wdados <= dgvApoio.RowCount - 1
             If CStr(dgvApoio.Rows(wdados).Cells(1).Value) = "Apoio" Then
-                lacou13 = lacou13 + 20
-                Reuniao = dgvApoio.Rows(wdados).Cells(2).Value
-                Anos = dgvApoio.Rows(wdados).Cells(3).Value
+                posicaoY = posicaoY + 20
+                texto1 = dgvApoio.Rows(wdados).Cells(2).Value
+                texto2 = dgvApoio.Rows(wdados).Cells(3).Value
 
-                e.Graphics.DrawString(Reuniao, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
-                e.Graphics.DrawString(Anos, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 340, lacou13, New StringFormat())
+                e.Graphics.DrawString(texto1, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(texto2, Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 340, posicaoY, New StringFormat())
                 ' Each sustaining takes 40 units: the name line plus a blank line for who presents
                 ' it.
-                lacou13 = lacou13 + 20
-                e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, lacou13, New StringFormat())
+                posicaoY = posicaoY + 20
+                e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", Tamanho_Tahoma8, Brushes.Black, Margem_Esquerda + 10, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         Loop
         ' The closing rule sits 20 below the last entry.
-        lacou13 = lacou13 + 20
-        e.Graphics.DrawLine(caneta, Margem_Esquerda, lacou13, Margem_Direita, lacou13)
+        posicaoY = posicaoY + 20
+        e.Graphics.DrawLine(caneta, Margem_Esquerda, posicaoY, Margem_Direita, posicaoY)
 
         '=====================================================================================================================================
 
