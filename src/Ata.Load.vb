@@ -8,40 +8,42 @@ Partial Public Class Ata
     Private Sub Ata_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim wnumdia As Integer
-        Dim dia As Integer
+        Dim mes As Integer
 
         ' DayOfWeek is 0 only for Sunday.
         wnumdia = Me.dtpData.Value.DayOfWeek
 
-        dia = dtpData.Value.Month
+        mes = dtpData.Value.Month
 
-        Dim wi = 0
+        Dim semana = 0
 
 
         ' Counts which Sunday of its month the chosen date is. Each pass steps one more week back
         ' and stops once that week falls in another month, where wnumdia is set to 2 only to end
         ' the loop. Example: a Sunday on the 15th reaches the 8th and the 1st, then the previous
-        ' month at 21 days back, so wi = 3. A weekday never enters the loop and leaves wi at 0.
+        ' month at 21 days back, so semana = 3. A weekday never enters the loop and leaves semana
+        ' at 0.
         While wnumdia = 0
-            wi += 1
-            wnumdia = Me.dtpData.Value.AddDays(-7 * wi).DayOfWeek
-            If dia <> Me.dtpData.Value.AddDays(-7 * wi).Month Then
+            semana += 1
+            wnumdia = Me.dtpData.Value.AddDays(-7 * semana).DayOfWeek
+            If mes <> Me.dtpData.Value.AddDays(-7 * semana).Month Then
                 wnumdia = 2
             End If
 
         End While
 
 
-        ' wi selects the schedule shown: 1 or 3, 2 or 4, 5, and 0 for a date that is not a Sunday.
-        If wi = 1 Or wi = 3 Then
+        ' semana selects the schedule shown: 1 or 3, 2 or 4, 5, and 0 for a date that is not a
+        ' Sunday.
+        If semana = 1 Or semana = 3 Then
             Me.cmbSacerdocio.Text = "1º e 3º Domingo"
             Me.Label35.Text = "Escola Dominical"
         Else
-            If wi = 2 Or wi = 4 Then
+            If semana = 2 Or semana = 4 Then
                 Me.cmbSacerdocio.Text = "2º e 4º Domingo"
                 Me.Label35.Text = "Soc. Soc./Moças e Quóruns do Sacerdócio:"
             Else
-                If wi = 5 Then
+                If semana = 5 Then
                     Me.cmbSacerdocio.Text = "5º Domingo"
                     Me.Label35.Text = "Aula do Bispado:"
                 Else

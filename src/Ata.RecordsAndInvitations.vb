@@ -9,24 +9,24 @@ Partial Public Class Ata
         ' Entries of two characters or fewer are rejected. The clear, save and reload below run on
         ' both branches, so a rejected entry still rewrites Apoio.xml with the unchanged table.
         If txtChamado.Text.Length > 2 Then
-            Dim linha10 As DataRow = DTApoioG.NewRow
+            Dim linhaG As DataRow = DTApoioG.NewRow
 
             ' The date is stored as text with two-digit day, two-digit month and four-digit year.
             ' CDate reads the picker text with the current culture.
-            linha10("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            linha10("tipo") = cmbApoio.Text
-            linha10("nome") = txtMembApoio.Text
-            linha10("chamado") = txtChamado.Text
-            DTApoioG.Rows.Add(linha10)
+            linhaG("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linhaG("tipo") = cmbApoio.Text
+            linhaG("nome") = txtMembApoio.Text
+            linhaG("chamado") = txtChamado.Text
+            DTApoioG.Rows.Add(linhaG)
             dgvApoioG.Refresh()
 
-            Dim linha4 As DataRow = DTApoio.NewRow
+            Dim linha As DataRow = DTApoio.NewRow
 
-            linha4("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            linha4("tipo") = cmbApoio.Text
-            linha4("nome") = txtMembApoio.Text
-            linha4("chamado") = txtChamado.Text
-            DTApoio.Rows.Add(linha4)
+            linha("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linha("tipo") = cmbApoio.Text
+            linha("nome") = txtMembApoio.Text
+            linha("chamado") = txtChamado.Text
+            DTApoio.Rows.Add(linha)
             dgvApoio.Refresh()
         Else
             MsgBox("Preencha todos os campos!")
@@ -46,20 +46,20 @@ Partial Public Class Ata
         ' Same rule as for support entries: names of two characters or fewer are rejected, yet the
         ' save below still runs.
         If txtMembro.Text.Length > 2 Then
-            Dim linha3 As DataRow = DTOrdenaG.NewRow
-            linha3("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            linha3("ordenanca") = cmbOrdena.Text
-            linha3("nome") = txtMembro.Text
-            linha3("por") = txtOrdPor.Text
-            DTOrdenaG.Rows.Add(linha3)
+            Dim linhaG As DataRow = DTOrdenaG.NewRow
+            linhaG("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linhaG("ordenanca") = cmbOrdena.Text
+            linhaG("nome") = txtMembro.Text
+            linhaG("por") = txtOrdPor.Text
+            DTOrdenaG.Rows.Add(linhaG)
             dgvOrdenaG.Refresh()
 
-            Dim linha2 As DataRow = DTOrdena.NewRow
-            linha2("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
-            linha2("ordenanca") = cmbOrdena.Text
-            linha2("nome") = txtMembro.Text
-            linha2("por") = txtOrdPor.Text
-            DTOrdena.Rows.Add(linha2)
+            Dim linha As DataRow = DTOrdena.NewRow
+            linha("data") = Format(CDate(dtpData.Text), "dd/MM/yyyy")
+            linha("ordenanca") = cmbOrdena.Text
+            linha("nome") = txtMembro.Text
+            linha("por") = txtOrdPor.Text
+            DTOrdena.Rows.Add(linha)
             dgvOrdena.Refresh()
         Else
             MsgBox("Preencha todos os campos!")

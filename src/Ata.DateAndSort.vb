@@ -2,30 +2,30 @@ Imports System.Data.OleDb
 Partial Public Class Ata
     Inherits System.Windows.Forms.Form
 
-    Private Sub dtpData_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
-        ' DayOfWeek is 0 only for Sunday, so any other day skips the loop and leaves dia at 0,
+    Private Sub dtpData_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
+        ' DayOfWeek is 0 only for Sunday, so any other day skips the loop and leaves semana at 0,
         ' which falls to the "Dia da Semana" branch below.
-        Dim MyDate As Integer = CInt(dtpData.Value.DayOfWeek)
-        Dim MyMonth As Integer = dtpData.Value.Month
-        Dim dia As Object = 0
-        If MyDate = 0 Then
-            While MyDate = 0
+        Dim wnumdia As Integer = CInt(dtpData.Value.DayOfWeek)
+        Dim mes As Integer = dtpData.Value.Month
+        Dim semana As Object = 0
+        If wnumdia = 0 Then
+            While wnumdia = 0
 
-                dia += 1
-                MyDate = dtpData.Value.AddDays(-7 * dia).DayOfWeek
-                If MyMonth <> dtpData.Value.AddDays(-7 * dia).Month Then
-                    MyDate = 2
+                semana += 1
+                wnumdia = dtpData.Value.AddDays(-7 * semana).DayOfWeek
+                If mes <> dtpData.Value.AddDays(-7 * semana).Month Then
+                    wnumdia = 2
                 End If
             End While
         End If
-        ' dia runs from 1 to 5 for a Sunday, since a month holds at most five.
-        If dia = 1 Or dia = 3 Then
+        ' semana runs from 1 to 5 for a Sunday, since a month holds at most five.
+        If semana = 1 Or semana = 3 Then
             cmbSacerdocio.Text = "1º e 3º Domingo"
             Label35.Text = "Escola Dominical"
-        ElseIf dia = 2 Or dia = 4 Then
+        ElseIf semana = 2 Or semana = 4 Then
             cmbSacerdocio.Text = "2º e 4º Domingo"
             Label35.Text = "Soc. Soc./Moças e Quóruns do Sacerdócio:"
-        ElseIf dia = 5 Then
+        ElseIf semana = 5 Then
             cmbSacerdocio.Text = "5º Domingo"
             Label35.Text = "Aula do Bispado:"
         Else

@@ -172,10 +172,9 @@ Partial Public Class Ata
     Private Sub dgvAnuncios_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvAnuncios.DoubleClick
         Try
             Dim resposta As Integer
-            ' VB turns the DialogResult into its number as text, so resposta receives 6 for Yes.
-            resposta = CType((MessageBox.Show("Deseja excluir o registro? " + CStr(dgvAnuncios.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo)), String)
+            resposta = MessageBox.Show("Deseja excluir o registro? " + CStr(dgvAnuncios.CurrentRow.Cells(0).Value), "Excluir Registro", MessageBoxButtons.YesNo)
 
-            If resposta = 6 Then
+            If resposta = DialogResult.Yes Then
 
                 CType(dgvAnuncios.CurrentRow.DataBoundItem, DataRowView).Delete()
 

@@ -7,9 +7,8 @@ Partial Public Class Ata
     Private Sub btnImpre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpre.Click
         wdados = 0
         paginaAtual = 1
-        ' MessageBox returns a DialogResult whose numeric value for Yes equals vbYes. Only Yes
-        ' prints directly. No or closing the box leads to the preview branch.
-        Dim resp As Integer = CInt(CStr(MessageBox.Show("Deseja Realmente Imprimir? ", "Ata Sacramental", MessageBoxButtons.YesNo)))
+        ' Only Yes prints directly. No or closing the box leads to the preview branch.
+        Dim resp As Integer = MessageBox.Show("Deseja Realmente Imprimir? ", "Ata Sacramental", MessageBoxButtons.YesNo)
 
         If resp = vbYes Then
 
@@ -80,7 +79,7 @@ Partial Public Class Ata
         Dim mBottom As Single
 
         'definições de tamanho
-        Dim FontHeigth As Integer
+        Dim posicaoY As Integer
         Dim TopMargin As Integer
 
         Dim NumberOfLinesPrinted As Integer
@@ -118,9 +117,9 @@ Partial Public Class Ata
         fFont = New Font("Tahoma", 8)
 
         TopMargin = 10
-        ' FontHeigth is the running y position for the rest of the page. Starting at 230 matches
+        ' posicaoY is the running y position for the rest of the page. Starting at 230 matches
         ' the "Visitantes" heading drawn at 230, so the first blank line lands at 260.
-        FontHeigth = 230
+        posicaoY = 230
 
         ' The title takes the unit name from Form1's label, so that form's label must be filled in
         ' before printing.
@@ -147,15 +146,15 @@ Partial Public Class Ata
         e.Graphics.DrawLine(pPen, marginLeft, 210, mRight, 210)
 
         e.Graphics.DrawString("Visitantes/Pesquisadores", mFont, Brushes.Black, marginLeft + 10, 230, New StringFormat())
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Reconhecimentos", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Reconhecimentos", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("ANÚNCIOS", mFont, Brushes.Blue, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("ANÚNCIOS", mFont, Brushes.Blue, marginLeft + 10, posicaoY, New StringFormat())
 
 
         wdados = 0
@@ -163,7 +162,7 @@ Partial Public Class Ata
 
             ' Each announcement adds 20 units, so the rest of the page shifts down with the number
             ' of rows.
-            FontHeigth = FontHeigth + 20
+            posicaoY = posicaoY + 20
 
             ' Cell 0 must convert to a date. It prints as day/month, for example 7 March becomes
             ' 07/03.
@@ -182,36 +181,36 @@ Partial Public Class Ata
             ' case-sensitive.
             If x = "Estaca" Then
 
-                e.Graphics.DrawString(y, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(w, fFont, Brushes.Black, marginLeft + 260, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(w, fFont, Brushes.Black, marginLeft + 260, posicaoY, New StringFormat())
 
             Else
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(w, fFont, Brushes.Black, marginLeft + 260, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(w, fFont, Brushes.Black, marginLeft + 260, posicaoY, New StringFormat())
 
             End If
 
             ' Columns begin at offsets 60, 100 and 150 and are not clipped, so long values overlap
             ' the next column.
-            e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 60, FontHeigth, New StringFormat())
-            e.Graphics.DrawString(x, fFont, Brushes.Black, marginLeft + 100, FontHeigth, New StringFormat())
-            e.Graphics.DrawString(z, fFont, Brushes.Black, marginLeft + 150, FontHeigth, New StringFormat())
+            e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 60, posicaoY, New StringFormat())
+            e.Graphics.DrawString(x, fFont, Brushes.Black, marginLeft + 100, posicaoY, New StringFormat())
+            e.Graphics.DrawString(z, fFont, Brushes.Black, marginLeft + 150, posicaoY, New StringFormat())
             wdados = wdados + 1
 
         End While
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("_______________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("_______________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 40
-        e.Graphics.DrawString("Hino de Abertura: " + txtHinoAbertura.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 40
+        e.Graphics.DrawString("Hino de Abertura: " + txtHinoAbertura.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Oração de Início: " + txtPOracao.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Oração de Início: " + txtPOracao.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 40
-        e.Graphics.DrawString("Confirmação de Membros Recem Batizados ", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 40
+        e.Graphics.DrawString("Confirmação de Membros Recem Batizados ", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
         wdados = 0
@@ -221,28 +220,28 @@ Partial Public Class Ata
             ' in column 1. CStr turns an empty cell into "", which matches no section.
             If CStr(dgvOrdena.Rows(wdados).Cells(1).Value) = "Confirmação de Membros Novos" Then
 
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
                 ' Column 0 holds the member's name and column 2 the person performing the
                 ' ordinance.
                 y = dgvOrdena.Rows(wdados).Cells(0).Value
                 y1 = "Por: " + CStr(dgvOrdena.Rows(wdados).Cells(2).Value)
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         End While
 
 
-        FontHeigth = FontHeigth + 30
+        posicaoY = posicaoY + 30
         ' A blank name/performer line is always added after the listed rows for handwritten
         ' entries.
-        e.Graphics.DrawString("___________________________________________________ Por:_______________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        e.Graphics.DrawString("___________________________________________________ Por:_______________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 40
-        e.Graphics.DrawString("Benção de Crianças ", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 40
+        e.Graphics.DrawString("Benção de Crianças ", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
         wdados = 0
@@ -250,34 +249,34 @@ Partial Public Class Ata
 
             If CStr(dgvOrdena.Rows(wdados).Cells(1).Value) = "Benção de Crianças" Then
 
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
                 y = dgvOrdena.Rows(wdados).Cells(0).Value
                 y1 = "Por: " + CStr(dgvOrdena.Rows(wdados).Cells(2).Value)
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, posicaoY, New StringFormat())
 
                 ' Each child blessing adds a "Filiação" line, so a child takes 50 units of height
                 ' against 20 for other ordinances.
-                FontHeigth = FontHeigth + 30
-                e.Graphics.DrawString("Filiação:_____________________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+                posicaoY = posicaoY + 30
+                e.Graphics.DrawString("Filiação:_____________________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         End While
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("___________________________________________________ Por:_______________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("___________________________________________________ Por:_______________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Filiação:______________________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Filiação:______________________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 40
-        e.Graphics.DrawString("Voto de Plena Aceitação", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 40
+        e.Graphics.DrawString("Voto de Plena Aceitação", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 20
-        e.Graphics.DrawString("* Para os membros recem batizados que foram confirmados em um domingo anterior ou membros transferidos para unidade.", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 20
+        e.Graphics.DrawString("* Para os membros recem batizados que foram confirmados em um domingo anterior ou membros transferidos para unidade.", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
 
@@ -286,43 +285,43 @@ Partial Public Class Ata
 
             If CStr(dgvOrdena.Rows(wdados).Cells(1).Value) = "Voto de Plena Aceitação" Then
 
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
                 y = dgvOrdena.Rows(wdados).Cells(0).Value
                 y1 = "Por: " + CStr(dgvOrdena.Rows(wdados).Cells(2).Value)
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 390, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         End While
 
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawLine(pPen, marginLeft, FontHeigth, mRight - 20, FontHeigth)
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawLine(pPen, marginLeft, posicaoY, mRight - 20, posicaoY)
 
-        FontHeigth = FontHeigth + 10
-        e.Graphics.DrawString("* Os lideres devem dar o exemplo de reverência durante o tempo que precede a reunião sacramental;", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 10
+        e.Graphics.DrawString("* Os lideres devem dar o exemplo de reverência durante o tempo que precede a reunião sacramental;", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 15
-        e.Graphics.DrawString("* O Bispado e os oradores devem estar em seus lugares pelo menos cinco minutos antes da reunião;", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 15
+        e.Graphics.DrawString("* O Bispado e os oradores devem estar em seus lugares pelo menos cinco minutos antes da reunião;", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 15
-        e.Graphics.DrawString("* A mesa do sacramento deve ser preparada antes do início da reunião;", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 15
+        e.Graphics.DrawString("* A mesa do sacramento deve ser preparada antes do início da reunião;", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 15
-        e.Graphics.DrawString("* Na Reunião de Testemunhos o membro que dirige a reunião presta um breve testemunho;", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 15
+        e.Graphics.DrawString("* Na Reunião de Testemunhos o membro que dirige a reunião presta um breve testemunho;", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 15
-        e.Graphics.DrawString("* O Bispado deve incentivar os membros a prestar testemunhos breves para que mais pessoas tenham a oportunidade de participar.", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 15
+        e.Graphics.DrawString("* O Bispado deve incentivar os membros a prestar testemunhos breves para que mais pessoas tenham a oportunidade de participar.", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 20
-        e.Graphics.DrawLine(pPen, marginLeft, FontHeigth, mRight - 20, FontHeigth)
+        posicaoY = posicaoY + 20
+        e.Graphics.DrawLine(pPen, marginLeft, posicaoY, mRight - 20, posicaoY)
         ' The side rules start 90 units above the bottom rule: 10 + 15 + 15 + 15 + 15 + 20 = 90
         ' since the top rule was drawn, so the five reminder lines are boxed exactly.
-        e.Graphics.DrawLine(pPen, marginLeft, FontHeigth - 90, marginLeft, FontHeigth)
-        e.Graphics.DrawLine(pPen, mRight - 20, FontHeigth - 90, mRight - 20, FontHeigth)
+        e.Graphics.DrawLine(pPen, marginLeft, posicaoY - 90, marginLeft, posicaoY)
+        e.Graphics.DrawLine(pPen, mRight - 20, posicaoY - 90, mRight - 20, posicaoY)
 
 
         LinesPerPage = e.MarginBounds.Height / fFont.GetHeight(e.Graphics) - 10
@@ -349,7 +348,7 @@ Partial Public Class Ata
     Private Sub btnImpVerso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImpVerso.Click
         wdados = 0
         paginaAtual = 1
-        Dim resp As Integer = CInt(CStr(MessageBox.Show("Deseja Realmente Imprimir? ", "Ata Sacramental (Verso)", MessageBoxButtons.YesNo)))
+        Dim resp As Integer = MessageBox.Show("Deseja Realmente Imprimir? ", "Ata Sacramental (Verso)", MessageBoxButtons.YesNo)
 
         If resp = vbYes Then
 
@@ -409,7 +408,7 @@ Partial Public Class Ata
         Dim mBottom As Single
 
         'definições de tamanho
-        Dim FontHeigth As Integer
+        Dim posicaoY As Integer
         Dim TopMargin As Integer
 
         Dim NumberOfLinesPrinted As Integer
@@ -445,7 +444,7 @@ Partial Public Class Ata
         fFont = New Font("Tahoma", 8)
 
         TopMargin = 10
-        FontHeigth = 280
+        posicaoY = 280
 
         e.Graphics.DrawString("Ata Sacramental " + Form1.lblUnidade.Text, tFont, Brushes.Black, marginLeft + 140, 25, New StringFormat())
 
@@ -464,31 +463,31 @@ Partial Public Class Ata
         wdados = 0
         ' This overrides the 280 set above. Release rows start under the heading at 70, so the
         ' first row is at 90.
-        FontHeigth = 70
+        posicaoY = 70
         While wdados <= dgvApoio.RowCount - 1
 
             If CStr(dgvApoio.Rows(wdados).Cells(1).Value) = "Desobrigação" Then
 
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
                 ' Column 2 holds the name and column 3 the calling, drawn at offsets 10 and 310.
                 y = dgvApoio.Rows(wdados).Cells(2).Value
                 y1 = dgvApoio.Rows(wdados).Cells(3).Value
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 310, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 310, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         End While
 
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("____________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("____________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("APOIOS/AVANÇAMENTOS", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("____________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("____________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("APOIOS/AVANÇAMENTOS", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
         wdados = 0
@@ -496,115 +495,115 @@ Partial Public Class Ata
 
             If CStr(dgvApoio.Rows(wdados).Cells(1).Value) = "Apoio" Then
 
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
                 y = dgvApoio.Rows(wdados).Cells(2).Value
                 y1 = dgvApoio.Rows(wdados).Cells(3).Value
 
-                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 310, FontHeigth, New StringFormat())
+                e.Graphics.DrawString(y, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+                e.Graphics.DrawString(y1, fFont, Brushes.Black, marginLeft + 310, posicaoY, New StringFormat())
 
 
                 ' Each sustaining adds a "DESIGNADO POR" line, so it uses 40 units against 20 for
                 ' a release.
-                FontHeigth = FontHeigth + 20
+                posicaoY = posicaoY + 20
 
-                e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+                e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
             End If
             wdados = wdados + 1
         End While
 
         ' Two spare calling/"designado por" pairs always follow for handwritten additions.
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("DESIGNADO POR:___________________________________________________________________________ ", fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
         ' At a ward conference, an extra line marks the sustaining of general and local leaders.
         ' It pushes the rest of the page down by 30.
         If Me.CBConferencia.Checked = True Then
 
-            FontHeigth = FontHeigth + 30
-            e.Graphics.DrawString("* * * * * Apoios da Liderança Geral e Local da Igreja * * * * *", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+            posicaoY = posicaoY + 30
+            e.Graphics.DrawString("* * * * * Apoios da Liderança Geral e Local da Igreja * * * * *", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
         End If
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Hino Sacramental: " + cmbHinoSacra.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Hino Sacramental: " + cmbHinoSacra.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Sacramento abençoado por: _________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Sacramento abençoado por: _________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("ORADORES", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("ORADORES", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("1º Orador: " + txtPorador.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        e.Graphics.DrawString("Tema: " + txtTPOrador.Text, fFont, Brushes.Black, marginLeft + 420, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("1º Orador: " + txtPorador.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        e.Graphics.DrawString("Tema: " + txtTPOrador.Text, fFont, Brushes.Black, marginLeft + 420, posicaoY, New StringFormat())
         ' The speaking time is drawn at x = 40 + 680 = 720, that is 7.2 in from the page edge.
         ' Long themes starting at 460 can run into it.
-        e.Graphics.DrawString(cmbTempo1.Text, fFont, Brushes.Black, marginLeft + 680, FontHeigth, New StringFormat())
+        e.Graphics.DrawString(cmbTempo1.Text, fFont, Brushes.Black, marginLeft + 680, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("2º Orador: " + txtSOrador.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        e.Graphics.DrawString("Tema: " + txtTSOrador.Text, fFont, Brushes.Black, marginLeft + 420, FontHeigth, New StringFormat())
-        e.Graphics.DrawString(cmbTempo2.Text, fFont, Brushes.Black, marginLeft + 680, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("2º Orador: " + txtSOrador.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        e.Graphics.DrawString("Tema: " + txtTSOrador.Text, fFont, Brushes.Black, marginLeft + 420, posicaoY, New StringFormat())
+        e.Graphics.DrawString(cmbTempo2.Text, fFont, Brushes.Black, marginLeft + 680, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Hino Especial: " + txtHinoE.Text, mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Hino Especial: " + txtHinoE.Text, mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Último Orador: " + txtUOrador.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
-        e.Graphics.DrawString("Tema: " + txtTUOrador.Text, fFont, Brushes.Black, marginLeft + 420, FontHeigth, New StringFormat())
-        e.Graphics.DrawString(cmbTempo3.Text, fFont, Brushes.Black, marginLeft + 680, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Último Orador: " + txtUOrador.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
+        e.Graphics.DrawString("Tema: " + txtTUOrador.Text, fFont, Brushes.Black, marginLeft + 420, posicaoY, New StringFormat())
+        e.Graphics.DrawString(cmbTempo3.Text, fFont, Brushes.Black, marginLeft + 680, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Hino de Encerramento: " + txtUHino.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Hino de Encerramento: " + txtUHino.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Oração de Encerramento: " + txtOFinal.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Oração de Encerramento: " + txtOFinal.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Pósludio: " + txtPosludio.Text, fFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Pósludio: " + txtPosludio.Text, fFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("Membros que faltaram na Reunião", mFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("Membros que faltaram na Reunião", mFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
-        FontHeigth = FontHeigth + 30
-        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+        posicaoY = posicaoY + 30
+        e.Graphics.DrawString("________________________________________________________________________________________", pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
         ' The priesthood block prints only when the combo text is exactly one of these two values.
         ' Any other text leaves the bottom of the page blank.
         If cmbSacerdocio.Text = "5º Domingo" Or cmbSacerdocio.Text = "2º e 4º Domingo" Then
 
-            FontHeigth = FontHeigth + 40
-            e.Graphics.DrawString(cmbSacerdocio.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+            posicaoY = posicaoY + 40
+            e.Graphics.DrawString(cmbSacerdocio.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
             ' Label35's text is drawn in blue beside the combo text on the same row.
-            e.Graphics.DrawString(Label35.Text, mFont, Brushes.Blue, marginLeft + 150, FontHeigth, New StringFormat())
+            e.Graphics.DrawString(Label35.Text, mFont, Brushes.Blue, marginLeft + 150, posicaoY, New StringFormat())
 
-            FontHeigth = FontHeigth + 30
+            posicaoY = posicaoY + 30
             ' This repeats the "DIRIGIDA" name from the front side.
-            e.Graphics.DrawString("Dirigida: " + txtDirigida.Text, pFont, Brushes.Black, marginLeft + 10, FontHeigth, New StringFormat())
+            e.Graphics.DrawString("Dirigida: " + txtDirigida.Text, pFont, Brushes.Black, marginLeft + 10, posicaoY, New StringFormat())
 
         End If
 

@@ -546,7 +546,7 @@ Partial Public Class Ata
     ''' Rebuilds the announcement list each time the start date's text changes, reading dtpFim at
     ''' that moment; a change to the end date alone is not acted on here.
     ''' </summary>
-    Private Sub dtpInicio_TextChanged(sender As Object, e As EventArgs) Handles dtpInicio.ValueChanged
+    Private Sub dtpInicio_ValueChanged(sender As Object, e As EventArgs) Handles dtpInicio.ValueChanged
         Dim wreg As Object
         ' Columns added by name only are string columns, so dates stay as text until CDate parses
         ' them below.

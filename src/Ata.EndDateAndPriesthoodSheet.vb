@@ -5,7 +5,7 @@ Partial Public Class Ata
     ''' Runs on every change of the end date. The table is rebuilt from scratch, so rows removed by
     ''' an earlier filter come back before the new date range is applied.
     ''' </summary>
-    Private Sub dtpFim_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFim.ValueChanged
+    Private Sub dtpFim_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFim.ValueChanged
 
         ' The print handler reads grid cells by position, so this column order must match the
         ' Cells(0) to Cells(4) reads there.
