@@ -110,7 +110,7 @@ Partial Public Class Ata
         e.Graphics.DrawString("ANÚNCIOS", textBoldFont2,
                                     Brushes.Blue, w_print_x + 10, wlinha, New StringFormat)
 
-        ' wdados is the class field also used by the filter loops in dtpInicio_TextChanged, so it
+        ' wdados is the class field also used by the filter loops in dtpInicio_ValueChanged, so it
         ' must be reset here before the row loop.
         wdados = 0
 
