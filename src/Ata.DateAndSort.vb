@@ -3,13 +3,13 @@ Partial Public Class Ata
     Inherits System.Windows.Forms.Form
 
     Private Sub dtpData_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpData.ValueChanged
-        ' DayOfWeek is 0 only for Sunday, so any other day skips the loop and leaves semana at 0,
-        ' which falls to the "Dia da Semana" branch below.
-        Dim wnumdia As Integer = CInt(dtpData.Value.DayOfWeek)
+        ' Any day but Sunday skips the loop and leaves semana at 0, which falls to the "Dia da
+        ' Semana" branch below.
+        Dim wnumdia As Integer = dtpData.Value.DayOfWeek
         Dim mes As Integer = dtpData.Value.Month
         Dim semana As Object = 0
-        If wnumdia = 0 Then
-            While wnumdia = 0
+        If wnumdia = DayOfWeek.Sunday Then
+            While wnumdia = DayOfWeek.Sunday
 
                 semana += 1
                 wnumdia = dtpData.Value.AddDays(-7 * semana).DayOfWeek

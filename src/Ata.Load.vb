@@ -10,7 +10,6 @@ Partial Public Class Ata
         Dim wnumdia As Integer
         Dim mes As Integer
 
-        ' DayOfWeek is 0 only for Sunday.
         wnumdia = Me.dtpData.Value.DayOfWeek
 
         mes = dtpData.Value.Month
@@ -23,7 +22,7 @@ Partial Public Class Ata
         ' the loop. Example: a Sunday on the 15th reaches the 8th and the 1st, then the previous
         ' month at 21 days back, so semana = 3. A weekday never enters the loop and leaves semana
         ' at 0.
-        While wnumdia = 0
+        While wnumdia = DayOfWeek.Sunday
             semana += 1
             wnumdia = Me.dtpData.Value.AddDays(-7 * semana).DayOfWeek
             If mes <> Me.dtpData.Value.AddDays(-7 * semana).Month Then
